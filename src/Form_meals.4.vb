@@ -163,4 +163,167 @@ Partial Public Class Form_meals
 
     End Sub
 
+    Dim pvi_z As Integer
+    Dim pvs_Input_event As String
+    Dim pvs_meal_event As String
+
+    ' The first three period headers take the meal names that show_Table1 split from
+    ' userDataSet(10).
+    Private Sub init_Time_Period_Location()
+        TBox_Period1_Text = pvdate_T_str(0)
+        TBox_Period2_Text = pvdate_T_str(1)
+        TBox_Period3_Text = pvdate_T_str(2)
+    End Sub
+
+    ' The shown period from this form's pickers, without the time of day and in order.
+    Public Sub Change_Show_Date()
+        If DTP_Lower.Value <= DTP_Upper.Value Then
+            pvdate_show_date(0) = DTP_Lower.Value.Date
+            pvdate_show_date(1) = DTP_Upper.Value.Date
+        Else
+            pvdate_show_date(0) = DTP_Upper.Value.Date
+            pvdate_show_date(1) = DTP_Lower.Value.Date
+        End If
+    End Sub
+
+    ' Equal columns for the meal table, and six for the statistics panel.
+    Private Sub Table_Change_Size()
+        Dim i As Integer
+        With FpSpread1.ActiveSheet
+            For i = 0 To 3 + CInt(userDataSet(9)) * 2 - 1
+                .Columns(i).Width = CInt((FpSpread1.Width - 20) / (3 + CInt(userDataSet(9)) * 2))
+                .Columns(i).Resizable = False
+            Next
+        End With
+        With FpSpread2.ActiveSheet
+            For i = 0 To 5
+                .Columns(i).Width = FpSpread2.Width / 6
+                If i Mod 2 = 0 Then .Columns(i).BackColor = Color.Silver
+            Next
+        End With
+    End Sub
+
+    Private Sub Spread2_View()
+        With FpSpread2.ActiveSheet
+            .RowCount = 5
+            .ColumnCount = 6
+            .RowHeaderColumnCount = 0
+            .ColumnHeaderRowCount = 0
+        End With
+    End Sub
+
+    Public Sub conn_Device_Show(ByVal d1 As Date, ByVal d2 As Date)
+    End Sub
+
+    Private Sub chart_1_summary()
+    End Sub
+
+#Region "Stats_Avg"
+    Private Sub Stats_Avg()
+        Dim MySheet As SheetView
+        Dim rowData As Integer, colData As Integer
+        ' All statistics arrays hold 11 slots (0 to 10) and data columns start at sheet column 2,
+        ' so the sheet may have at most 13 columns or the loops below run past the arrays.
+        Dim valCount As Double() = New Double(10) {}
+        Dim valCnt As Integer()
+        Dim MinVal As Double() = New Double(10) {}
+        Dim MaxVal As Double() = New Double(10) {}
+        Dim tIn_R As Integer()
+        valCnt = New Integer(10) {}
+        tIn_R = New Integer(10) {}
+
+        MySheet = FpSpread1.ActiveSheet()
+        For colData = 0 To 10
+            MaxVal(colData) = 1000
+        Next
+
+        For rowData = 0 To MySheet.RowCount - 1
+            ' Columns
+            For colData = 0 To MySheet.ColumnCount - 3
+                ' Blank cells are skipped, so they count toward neither the sum, the in-target
+                ' count nor the number of readings.
+                If MySheet.Cells(rowData, colData + 2).Text <> "" Then
+                    valCount(colData) += MySheet.Cells(rowData, colData + 2).Value
+                    valCnt(colData) += 1
+                    If MinVal(colData) <= MySheet.Cells(rowData, colData + 2).Value Then
+                        MinVal(colData) = MySheet.Cells(rowData, colData + 2).Value
+                    End If
+                    If MaxVal(colData) >= MySheet.Cells(rowData, colData + 2).Value Then
+                        MaxVal(colData) = MySheet.Cells(rowData, colData + 2).Value
+                    End If
+                    ' The target range is inclusive at both ends, from pbs_Total_T(0) to
+                    ' pbs_Total_T(1).
+                    If (CInt(pbs_Total_T(0)) <= MySheet.Cells(rowData, colData + 2).Value) And _
+                          (CInt(pbs_Total_T(1)) >= MySheet.Cells(rowData, colData + 2).Value) Then
+                        tIn_R(colData) = tIn_R(colData) + 1
+                    End If
+                End If
+            Next
+            ' 날자 "/"형변환
+            Dim transString As String
+            ' 변환한 날자를 임시보관.
+            Dim tmpDate As Date
+            ' Column 1 must hold text CDate can parse; this step has no Try, so one bad date stops
+            ' the method before the summary rows are added.
+            transString = Format(CDate(MySheet.Cells(rowData, 1).Text), "yyyy")
+            tmpDate = New Date(transString, CDate(MySheet.Cells(rowData, 1).Text).Month, CDate(MySheet.Cells(rowData, 1).Text).Day, 12, 14, 0)
+            ' ToShortDateString drops the time set above, so the cell keeps only the date in the
+            ' current culture's short format.
+            MySheet.Cells(rowData, 1).Text = tmpDate.ToShortDateString()
+        Next
+
+        With MySheet
+            ' Five summary rows go after the data rows, from RowCount - 5 to RowCount - 1:
+            ' average, max, min, within target, number of measures. Each title spans the first two
+            ' columns.
+            .RowCount += 5
+            ' Span cell 제목 넣기
+            .AddSpanCell(.RowCount - 1, 0, 1, 2)
+            .AddSpanCell(.RowCount - 2, 0, 1, 2)
+            .AddSpanCell(.RowCount - 3, 0, 1, 2)
+            .AddSpanCell(.RowCount - 4, 0, 1, 2)
+            .AddSpanCell(.RowCount - 5, 0, 1, 2)
+
+            ' 색깔 바꾸기
+            .Rows(.RowCount - 5).BackColor = Color.Gray
+            .Rows(.RowCount - 4).BackColor = Color.Gray
+            .Rows(.RowCount - 3).BackColor = Color.Gray
+            .Rows(.RowCount - 2).BackColor = Color.Gray
+            .Rows(.RowCount - 1).BackColor = Color.Gray
+
+            .Rows(.RowCount - 5).ForeColor = Color.White
+            .Rows(.RowCount - 4).ForeColor = Color.White
+            .Rows(.RowCount - 3).ForeColor = Color.White
+            .Rows(.RowCount - 2).ForeColor = Color.White
+            .Rows(.RowCount - 1).ForeColor = Color.White
+
+            ' 제목을 넣는다.
+            .Cells(.RowCount - 5, 0).Text = Form_main.GetStr("average")
+            .Cells(.RowCount - 4, 0).Text = Form_main.GetStr("max")
+            .Cells(.RowCount - 3, 0).Text = Form_main.GetStr("min")
+            .Cells(.RowCount - 2, 0).Text = Form_main.GetStr("within_target")
+            .Cells(.RowCount - 1, 0).Text = Form_main.GetStr("number_of_measures")
+            ' An exception here is swallowed, and the columns after it stay blank.
+            Try
+                For colData = 0 To .ColumnCount - 3
+                    ' Average, max and min are written only for columns that had readings, which
+                    ' keeps the division off zero. In-target and count are always written and show
+                    ' 0 for empty columns.
+                    If valCnt(colData) <> 0 Then
+                        ' Rounded to a whole number, e.g. readings 100, 101 and 103 give 304 / 3 =
+                        ' 101.33, shown as "101".
+                        .Cells(.RowCount - 5, colData + 2).Text = Format(CDbl(valCount(colData) / valCnt(colData)), "0")
+                        .Cells(.RowCount - 4, colData + 2).Text = CStr(MinVal(colData))
+                        .Cells(.RowCount - 3, colData + 2).Text = CStr(MaxVal(colData))
+                    End If
+                    .Cells(.RowCount - 2, colData + 2).Text = CStr(tIn_R(colData))
+                    .Cells(.RowCount - 1, colData + 2).Text = CStr(valCnt(colData))
+                Next
+            Catch ex As Exception
+            End Try
+            MySheet = Nothing
+        End With
+    End Sub
+    '/=========== Stats_Avg / End Sub =====================
+#End Region
 End Class

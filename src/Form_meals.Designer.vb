@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form_meals
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -919,4 +935,25 @@ Partial Class Form_meals
         Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents ImageList_Table As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList_graph As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList_menu As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList_menu1 As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList_menu2 As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList_menu3 As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList_admin As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList_report As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList_help As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList_exit As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents Label_select As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents SheetView1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents FpSpread1_Sheet1 As FarPoint.Win.Spread.SheetView
 End Class

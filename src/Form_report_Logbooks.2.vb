@@ -421,4 +421,10 @@ next_step:
         End With
     End Sub
 
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+    End Sub
+
+    Private Sub Graph_Point_New()
+    End Sub
+
 End Class

@@ -31,4 +31,7 @@ Public Module mod_Protocol
 
     Public Declare Function SetProcessWorkingSetSize Lib "kernel32" (ByVal hProcess As Integer, ByVal dwMinimumWorkingSetSize As Integer, ByVal dwMaximumWorkingSetSize As Integer) As Integer
 
+    Public Sub show_Glucose_Data(ByVal path As String)
+    End Sub
+
 End Module

@@ -1,0 +1,3 @@
+Public Class Form_Admin
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Form_infor_Basic
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frm_Memo
+    Inherits System.Windows.Forms.Form
+End Class
