@@ -39,4 +39,16 @@ Public Class Form_main
         Me.Close()
     End Sub
 
+    Private Sub Btn_Report_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Report.Click
+        Dim f_Find_Member As New Form_Find_Member
+        If f_Find_Member.ShowDialog() = DialogResult.OK Then
+            Me.Hide()
+            Form_report_Logbooks.Show()
+        End If
+    End Sub
+
+    Private Sub Btn_Admin_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Admin.Click
+        Form_Admin.Show()
+    End Sub
+
 End Class

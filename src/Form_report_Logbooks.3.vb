@@ -342,7 +342,7 @@ Partial Public Class Form_report_Logbooks
 
     End Sub
 
-    Private Sub FpSpread1_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs)
+    Private Sub FpSpread1_CellClick(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.CellClickEventArgs) Handles FpSpread1.CellClick
         Dim memo_Dialog As frm_Memo
         Dim s_spread_memo As String
 
@@ -361,8 +361,9 @@ Partial Public Class Form_report_Logbooks
                         s_spread_memo = userDataSet(3) & "_" & Format(CDate(.Cells(e.Row, 0).Value), "yyyyMMdd") & Format(CDate(.Cells(e.Row, 1).Value), "HHmm") & "_" & .Cells(e.Row, 2).Text() & ".dba"
                     Else
                         ' In mmol/L the cell value is converted back to mg/dL and rounded so the
-                        ' name matches the mg/dL one. For example, 5.50 gives 99.
-                        s_spread_memo = userDataSet(3) & "_" & Format(CDate(.Cells(e.Row, 0).Value), "yyyyMMdd") & Format(CDate(.Cells(e.Row, 1).Value), "HHmm") & "_" & Format((CDbl(.Cells(e.Row, 2).Text) * 18), "0") & ".dba"
+                        ' name matches the mg/dL one. For example, 5.50 gives 99. HI and LO keep their
+                        ' text, as in mg/dL.
+                        s_spread_memo = userDataSet(3) & "_" & Format(CDate(.Cells(e.Row, 0).Value), "yyyyMMdd") & Format(CDate(.Cells(e.Row, 1).Value), "HHmm") & "_" & If(IsNumeric(.Cells(e.Row, 2).Text), Format((CDbl(.Cells(e.Row, 2).Text) * 18), "0"), .Cells(e.Row, 2).Text) & ".dba"
                     End If
 
                     ' Set before the dialog opens.
@@ -380,13 +381,13 @@ Partial Public Class Form_report_Logbooks
         End If
     End Sub
 
-    Private Sub DTP_Lower_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) '## 2009.01.13 수정 #.
+    Private Sub DTP_Lower_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTP_Lower.ValueChanged, DTP_Upper.ValueChanged '## 2009.01.13 수정 #.
 
         Timer1.Start()
 
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
         If pvi_cnt_Step = 1 Then Me.Close()
 

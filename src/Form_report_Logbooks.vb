@@ -37,6 +37,14 @@ Partial Public Class Form_report_Logbooks
     Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
     Friend WithEvents Label1 As System.Windows.Forms.Label
 
+    Private Sub Form_report_Logbooks_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        ReDim pvdate_show_date(1)
+        ReDim pvi_statc(14)
+        ReDim pvs_Over_Date(10), pvs_Over_Time(10), pvs_Over_Value(10)
+        ReDim pvs_Low_Date(10), pvs_Low_Time(10), pvs_Low_Value(10)
+        Cnv_Eng_Korea()
+    End Sub
+
 #Region "Table_Change_Size"
     '/============ Table_Change_SIze / Start Sub ==========
     Private Sub Table_Change_Size()
@@ -137,7 +145,7 @@ Partial Public Class Form_report_Logbooks
     ''' <summary>
     ''' One handler serves several labels and acts on whichever label raised the event.
     ''' </summary>
-    Private Sub Label_chart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label_chart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label_chart.Click, Lab_table.Click, Lab_Pinter.Click, Lab_infor.Click, Lab_manual.Click, Lab_Summ.Click
         If sender Is Label_chart Then
             Me.Close()
             Form_Line_chart.Show()
@@ -240,13 +248,13 @@ Partial Public Class Form_report_Logbooks
 
 
 #Region "Change_Color__picture"
-    Private Sub Label_chart_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label_chart_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_table.MouseEnter, Label_chart.MouseEnter, Lab_Pinter.MouseEnter, Lab_infor.MouseEnter, Lab_manual.MouseEnter, Lab_Summ.MouseEnter, Lab_admin_bt.MouseEnter, Lab_Report_bt.MouseEnter, Lab_help_bt.MouseEnter, Lab_exit_bt.MouseEnter
         ' Late-bound, so sender must expose ImageIndex. Image 0 shows on hover and image 1
         ' otherwise.
         sender.ImageIndex = 0
     End Sub
 
-    Private Sub Label_chart_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label_chart_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_table.MouseLeave, Label_chart.MouseLeave, Lab_Pinter.MouseLeave, Lab_infor.MouseLeave, Lab_manual.MouseLeave, Lab_Summ.MouseLeave, Lab_admin_bt.MouseLeave, Lab_Report_bt.MouseLeave, Lab_help_bt.MouseLeave, Lab_exit_bt.MouseLeave
         sender.ImageIndex = 1
     End Sub
 #End Region
@@ -311,16 +319,16 @@ Partial Public Class Form_report_Logbooks
     '/==================Cnv_Eng_Korea/End Sub==================
 #End Region
 
-    Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click
         Me.Close()
         Form_main.Hide_from()
     End Sub
 
-    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_admin_bt.Click
         Form_Admin.Show()
     End Sub
 
-    Private Sub Lab_Report_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)        'Report 버튼
+    Private Sub Lab_Report_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Report_bt.Click        'Report 버튼
         Dim SwiSubForm_report_member As Form_Find_Member
 
         SwiSubForm_report_member = New Form_Find_Member
@@ -331,7 +339,7 @@ Partial Public Class Form_report_Logbooks
     End Sub
 
     '/============ Cmb_Date_Inter_SelectedIndexChanged /Start Sub=
-    Private Sub Cmb_Date_Inter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_Date_Inter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Date_Inter.SelectedIndexChanged
         ' Index 5 ("all") uses show_All_DatePickup instead of show_DatePickup.
         If Cmb_Date_Inter.SelectedIndex = 5 Then         '전체 이면 
             show_All_DatePickup()
