@@ -389,13 +389,13 @@ Partial Public Class Form_meals
         pvsheet = Nothing
     End Sub
 
-    Private Sub Label_chart_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label_chart_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_table.MouseEnter, Label_chart.MouseEnter, Lab_Pinter.MouseEnter, Lab_infor.MouseEnter, Lab_manual.MouseEnter, Lab_Summ.MouseEnter, Lab_admin_bt.MouseEnter, Lab_Report_bt.MouseEnter, Lab_help_bt.MouseEnter, Lab_exit_bt.MouseEnter
         ' sender is late-bound, so this needs an object with an ImageIndex member. Image 0 shows
         ' while the pointer is over it and image 1 after it leaves.
         sender.ImageIndex = 0
     End Sub
 
-    Private Sub Label_chart_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label_chart_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_table.MouseLeave, Label_chart.MouseLeave, Lab_Pinter.MouseLeave, Lab_infor.MouseLeave, Lab_manual.MouseLeave, Lab_Summ.MouseLeave, Lab_admin_bt.MouseLeave, Lab_Report_bt.MouseLeave, Lab_help_bt.MouseLeave, Lab_exit_bt.MouseLeave
         sender.ImageIndex = 1
     End Sub
     ''' <summary>

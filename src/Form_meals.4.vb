@@ -16,7 +16,7 @@ Partial Public Class Form_meals
     Friend WithEvents DTP_Lower As System.Windows.Forms.DateTimePicker
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
 
-    Private Sub Cmb_Date_Inter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_Date_Inter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Date_Inter.SelectedIndexChanged
 
         ' Index 5 is "all data"; indexes 0 to 4 are ranges counted back from the first record.
         If Cmb_Date_Inter.SelectedIndex = 5 Then
@@ -104,7 +104,7 @@ Partial Public Class Form_meals
 
     End Sub
 
-    Private Sub Label_bt2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label_bt2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_bt2.Click
 
         Me.Close()
 
@@ -112,7 +112,7 @@ Partial Public Class Form_meals
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Console.WriteLine("Form_meals.Timer1_Tick")
 
         ' Stopped first so each Start gives exactly one refresh.
@@ -155,12 +155,52 @@ Partial Public Class Form_meals
         Timer1.Start()
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
         If pvi_cnt_Step = 1 Then
             Me.Close()
         End If
 
+    End Sub
+
+    Private Sub Form_meals_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        ReDim pvdate_T_str(6), pvdate_T_str_Time(6)
+        ReDim pvdate_show_date(1)
+        ReDim pvi_statc(14)
+        ReDim pvs_Over_Date(10), pvs_Over_Time(10), pvs_Over_Value(10)
+        ReDim pvs_Low_Date(10), pvs_Low_Time(10), pvs_Low_Value(10)
+        Cnv_Eng_Korea()
+        ' Wired here, not with Handles: the designer sets the pickers while the form is made,
+        ' before it loads, and a build then would run without the arrays above.
+        AddHandler DTP_Lower.ValueChanged, AddressOf DTP_Lower_ValueChanged
+        AddHandler DTP_Upper.ValueChanged, AddressOf DTP_Lower_ValueChanged
+    End Sub
+
+    ' The six menu labels, as the log book's Label_chart_Click does for them, for this window.
+    Private Sub Label_chart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label_chart.Click, Lab_table.Click, Lab_Pinter.Click, Lab_infor.Click, Lab_manual.Click, Lab_Summ.Click
+        If sender Is Label_chart Then
+            Me.Close()
+            Form_Line_chart.Show()
+        ElseIf sender Is Lab_Pinter Then
+            PictureBox1.Image = Glucose_Graph(PictureBox1.Size, pvdate_show_date(0), pvdate_show_date(1))
+            Me.Hide()
+            FpSpread1.ActiveSheet.PrintInfo = Report_PrintInfo(New Image() {PictureBox1.Image, ImageList2.Images(1)})
+            FpSpread1.PrintSheet(0)
+            Me.Show()
+        ElseIf sender Is Lab_infor Then
+            Me.Hide()
+            Form_main.parentNameOfInformationForm = "Form_meals"
+            pbb_Member_page_flag = True
+            Form_infor_Basic.Show()
+        ElseIf sender Is Lab_manual Then
+            Manual_Entry(Cmb_Date_Inter)
+        ElseIf sender Is Lab_Summ Then
+            If CInt(userDataSet(17)) = 0 Then
+                conn_Device_Show(DTP_Lower.Value, DTP_Upper.Value)
+            Else
+                Form_report_Logbooks.show_log_table(DTP_Lower.Value, DTP_Upper.Value)
+            End If
+        End If
     End Sub
 
     Dim pvi_z As Integer
@@ -240,9 +280,9 @@ Partial Public Class Form_meals
         For rowData = 0 To MySheet.RowCount - 1
             ' Columns
             For colData = 0 To MySheet.ColumnCount - 3
-                ' Blank cells are skipped, so they count toward neither the sum, the in-target
-                ' count nor the number of readings.
-                If MySheet.Cells(rowData, colData + 2).Text <> "" Then
+                ' Blank, HI and LO cells are skipped, so they count toward neither the sum, the
+                ' in-target count nor the number of readings.
+                If IsNumeric(MySheet.Cells(rowData, colData + 2).Text) Then
                     valCount(colData) += MySheet.Cells(rowData, colData + 2).Value
                     valCnt(colData) += 1
                     If MinVal(colData) <= MySheet.Cells(rowData, colData + 2).Value Then

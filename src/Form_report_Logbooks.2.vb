@@ -425,33 +425,10 @@ next_step:
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
     End Sub
 
-    ''' <summary>
-    ''' Draws the period's readings that the statistics count as a small line graph, oldest on the
-    ''' left, with the target range as two green lines, into PictureBox1.Image; print_viewer prints
-    ''' it as the page header's image 0.
-    ''' </summary>
+    ' The period's readings as a small line graph: print_viewer prints it as the page header's
+    ' image 0.
     Private Sub Graph_Point_New()
-        Dim values As New List(Of Double)
-        For i As Integer = pbs_Last_data_cnt - 1 To 0 Step -1
-            If pvdate_show_date(0) > dbRecord(i, 0) Or pvdate_show_date(1) < dbRecord(i, 0) Then Continue For
-            If Form_meals.is_CS_HI_LO(dbRecord, i) Then Continue For
-            values.Add(CDbl(dbRecord(i, 1)))
-        Next
-        Dim bmp As New Bitmap(PictureBox1.Width * 2, PictureBox1.Height * 2)
-        Dim top As Double = Math.Max(300, If(values.Count > 0, values.Max(), 0))
-        Dim y = Function(v As Double) CSng(bmp.Height - 4 - v / top * (bmp.Height - 8))
-        Dim x = Function(k As Integer) CSng(4 + k * (bmp.Width - 8) / Math.Max(1, values.Count - 1))
-        Using g As Graphics = Graphics.FromImage(bmp)
-            g.Clear(Color.White)
-            g.DrawRectangle(Pens.Gray, 0, 0, bmp.Width - 1, bmp.Height - 1)
-            g.DrawLine(Pens.Green, 0, y(CDbl(pbs_Total_T(0))), bmp.Width, y(CDbl(pbs_Total_T(0))))
-            g.DrawLine(Pens.Green, 0, y(CDbl(pbs_Total_T(1))), bmp.Width, y(CDbl(pbs_Total_T(1))))
-            For k As Integer = 0 To values.Count - 1
-                If k > 0 Then g.DrawLine(Pens.Blue, x(k - 1), y(values(k - 1)), x(k), y(values(k)))
-                g.FillEllipse(Brushes.Blue, x(k) - 2, y(values(k)) - 2, 4, 4)
-            Next
-        End Using
-        PictureBox1.Image = bmp
+        PictureBox1.Image = Glucose_Graph(PictureBox1.Size, pvdate_show_date(0), pvdate_show_date(1))
     End Sub
 
 End Class

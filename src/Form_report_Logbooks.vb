@@ -43,6 +43,10 @@ Partial Public Class Form_report_Logbooks
         ReDim pvs_Over_Date(10), pvs_Over_Time(10), pvs_Over_Value(10)
         ReDim pvs_Low_Date(10), pvs_Low_Time(10), pvs_Low_Value(10)
         Cnv_Eng_Korea()
+        ' Wired here, not with Handles: the designer sets the pickers while the form is made,
+        ' before it loads, and a build then would run without the arrays above.
+        AddHandler DTP_Lower.ValueChanged, AddressOf DTP_Lower_ValueChanged
+        AddHandler DTP_Upper.ValueChanged, AddressOf DTP_Lower_ValueChanged
     End Sub
 
 #Region "Table_Change_Size"
@@ -166,22 +170,7 @@ Partial Public Class Form_report_Logbooks
             Form_infor_Basic.Show()
 
         ElseIf sender Is Lab_manual Then
-            Dim pvs_db_path_res As String = pbs_StartPath & "\Data\" & userDataSet(3) & ".dba"
-
-            If Form_manual.ShowDialog() = DialogResult.OK Then
-                '혈당.
-                show_Glucose_Data(pvs_db_path_res)
-                ' 초기화 하기. 
-                If Cmb_Date_Inter.SelectedIndex = userDataSet(5) Then
-                    ' Setting SelectedIndex to the value it already has raises no
-                    ' SelectedIndexChanged, so it is moved to 5 and back to force the period to
-                    ' reload after a manual entry.
-                    Cmb_Date_Inter.SelectedIndex = 5
-                    Cmb_Date_Inter.SelectedIndex = userDataSet(5)
-                Else
-                    Cmb_Date_Inter.SelectedIndex = userDataSet(5)
-                End If
-            End If
+            Manual_Entry(Cmb_Date_Inter)
         ElseIf sender Is Lab_Summ Then
             ' userDataSet(17) chooses between the Form_meals view and the log table for the
             ' summary.
@@ -211,30 +200,7 @@ Partial Public Class Form_report_Logbooks
 
         MySheet = Nothing
 
-        Dim myPrintInfo As New PrintInfo
-        Dim mySmartRules As New SmartPrintRulesCollection
-
-
-        Dim pm As New PrintMargin
-        pm.Top = 50
-        pm.Bottom = 10
-        pm.Footer = 20
-        myPrintInfo.Margin = pm
-        With myPrintInfo
-            .Centering = FarPoint.Win.Spread.Centering.Horizontal
-            Dim FILE As String = ""
-            ' The order matters: the header's graphic code refers to image index 0, which is
-            ' PictureBox1's image.
-            .Images = New Image() {PictureBox1.Image(), ImageList2.Images(1)}
-            .Colors = New Color() {Color.Green, Color.Yellow, Color.Gold, Color.Indigo, Color.Brown, Color.White}
-            .Header = "/g""0""/r"
-            ' /p prints the page number and /pc the page count.
-            .Footer = "                                                                                                          /p / /pc"
-            .AbortMessage = "Abort Printing?"
-            .ShowPrintDialog = True
-            .SmartPrintRules = mySmartRules
-            .Preview = True
-        End With
+        Dim myPrintInfo As PrintInfo = Report_PrintInfo(New Image() {PictureBox1.Image(), ImageList2.Images(1)})
         Me.Hide()
 
         FpSpread1.ActiveSheet().PrintInfo = myPrintInfo

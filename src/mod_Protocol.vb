@@ -1,3 +1,5 @@
+Imports FarPoint.Win.Spread
+
 ''' <summary>
 ''' Program-wide state shared by the forms: the chosen member's settings, its readings and the
 ''' flags that pass between the report windows.
@@ -73,5 +75,88 @@ Public Module mod_Protocol
         If i < 0 Then members.Add(values) Else members(i) = values
         IO.File.WriteAllLines(Member_File(), members.Select(Function(m) String.Join(ControlChars.Tab, m)), System.Text.Encoding.UTF8)
     End Sub
+
+    ''' <summary>
+    ''' The print settings of both report windows: images(0), the report's graph, heads the page,
+    ''' the page number and count foot it, and a preview shows first.
+    ''' </summary>
+    Public Function Report_PrintInfo(ByVal images() As Image) As PrintInfo
+        Dim myPrintInfo As New PrintInfo
+        Dim mySmartRules As New SmartPrintRulesCollection
+
+
+        Dim pm As New PrintMargin
+        pm.Top = 50
+        pm.Bottom = 10
+        pm.Footer = 20
+        myPrintInfo.Margin = pm
+        With myPrintInfo
+            .Centering = FarPoint.Win.Spread.Centering.Horizontal
+            Dim FILE As String = ""
+            ' The order matters: the header's graphic code refers to image index 0, the
+            ' report's graph.
+            .Images = images
+            .Colors = New Color() {Color.Green, Color.Yellow, Color.Gold, Color.Indigo, Color.Brown, Color.White}
+            .Header = "/g""0""/r"
+            ' /p prints the page number and /pc the page count.
+            .Footer = "                                                                                                          /p / /pc"
+            .AbortMessage = "Abort Printing?"
+            .ShowPrintDialog = True
+            .SmartPrintRules = mySmartRules
+            .Preview = True
+        End With
+        Return myPrintInfo
+    End Function
+
+    ''' <summary>
+    ''' The Manual button of both report windows: on OK from Form_manual, reloads the member's
+    ''' readings and rebuilds the period of the window's period list.
+    ''' </summary>
+    Public Sub Manual_Entry(ByVal Cmb_Date_Inter As ComboBox)
+        Dim pvs_db_path_res As String = pbs_StartPath & "\Data\" & userDataSet(3) & ".dba"
+
+        If Form_manual.ShowDialog() = DialogResult.OK Then
+            '혈당.
+            show_Glucose_Data(pvs_db_path_res)
+            ' 초기화 하기. 
+            If Cmb_Date_Inter.SelectedIndex = userDataSet(5) Then
+                ' Setting SelectedIndex to the value it already has raises no
+                ' SelectedIndexChanged, so it is moved to 5 and back to force the period to
+                ' reload after a manual entry.
+                Cmb_Date_Inter.SelectedIndex = 5
+                Cmb_Date_Inter.SelectedIndex = userDataSet(5)
+            Else
+                Cmb_Date_Inter.SelectedIndex = userDataSet(5)
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The readings dated d1 to d2 that the statistics count, as a small line graph, oldest on the
+    ''' left, with the target range (pbs_Total_T) as two green lines: a report's print header.
+    ''' </summary>
+    Public Function Glucose_Graph(ByVal size As Size, ByVal d1 As Date, ByVal d2 As Date) As Bitmap
+        Dim values As New List(Of Double)
+        For i As Integer = pbs_Last_data_cnt - 1 To 0 Step -1
+            If d1 > dbRecord(i, 0) Or d2 < dbRecord(i, 0) Then Continue For
+            If Form_meals.is_CS_HI_LO(dbRecord, i) Then Continue For
+            values.Add(CDbl(dbRecord(i, 1)))
+        Next
+        Dim bmp As New Bitmap(size.Width * 2, size.Height * 2)
+        Dim top As Double = Math.Max(300, If(values.Count > 0, values.Max(), 0))
+        Dim y = Function(v As Double) CSng(bmp.Height - 4 - v / top * (bmp.Height - 8))
+        Dim x = Function(k As Integer) CSng(4 + k * (bmp.Width - 8) / Math.Max(1, values.Count - 1))
+        Using g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            g.DrawRectangle(Pens.Gray, 0, 0, bmp.Width - 1, bmp.Height - 1)
+            g.DrawLine(Pens.Green, 0, y(CDbl(pbs_Total_T(0))), bmp.Width, y(CDbl(pbs_Total_T(0))))
+            g.DrawLine(Pens.Green, 0, y(CDbl(pbs_Total_T(1))), bmp.Width, y(CDbl(pbs_Total_T(1))))
+            For k As Integer = 0 To values.Count - 1
+                If k > 0 Then g.DrawLine(Pens.Blue, x(k - 1), y(values(k - 1)), x(k), y(values(k)))
+                g.FillEllipse(Brushes.Blue, x(k) - 2, y(values(k)) - 2, 4, 4)
+            Next
+        End Using
+        Return bmp
+    End Function
 
 End Module

@@ -10,6 +10,7 @@ Namespace FarPoint.Win.Spread
     Public Class Cell
         Friend ReadOnly Sheet As SheetView
         Private _value As Object
+        Private _text As String
         Private _foreColor As Color = Color.Empty
         Private _backColor As Color = Color.Empty
         Private _note As String
@@ -35,17 +36,31 @@ Namespace FarPoint.Win.Spread
             End Get
             Set(v As Object)
                 _value = v
+                _text = Nothing
                 Changed()
             End Set
         End Property
 
+        ''' <summary>
+        ''' The cell's text. Text that reads as a number gives a numeric Value (a Double), as a
+        ''' general cell does, unless the cell is a text cell; the text itself stays as typed.
+        ''' </summary>
         Public Property Text As String
             Get
+                If _text IsNot Nothing Then Return _text
                 If _value Is Nothing OrElse TypeOf _value Is DBNull Then Return ""
                 Return Convert.ToString(_value, Globalization.CultureInfo.CurrentCulture)
             End Get
             Set(v As String)
-                Value = v
+                Dim number As Double
+                If Not TypeOf CellType Is CellType.TextCellType AndAlso
+                   Double.TryParse(v, Globalization.NumberStyles.Float, Globalization.CultureInfo.CurrentCulture, number) Then
+                    _value = number
+                Else
+                    _value = v
+                End If
+                _text = v
+                Changed()
             End Set
         End Property
 
