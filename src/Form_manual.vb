@@ -23,7 +23,7 @@ Partial Public Class Form_manual
         ' The file holds one reading per LF-terminated line, with comma-separated fields in the
         ' grid's column order: date, value, event code, time and entry marker. There is no header
         ' row.
-        spread.LoadTextFile(pbs_StartPath & "\data\" & userDataSet(3) & ".dba", TextFileFlags.ForceCellDelimiter, Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.UTF8)
+        spread.LoadTextFile(pbs_StartPath & "\Data\" & userDataSet(3) & ".dba", TextFileFlags.ForceCellDelimiter, Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.UTF8)
 
         Try
             ' An empty first cell means the file had no readings. The form stays open with an
@@ -169,7 +169,7 @@ Partial Public Class Form_manual
         spread = Nothing
     End Sub
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Console.WriteLine("------------------ Timer1_Tick")
         Show_Data()
         ' Show_Data adds combo items on every call, so the timer is stopped to make it run only
@@ -177,7 +177,7 @@ Partial Public Class Form_manual
         Timer1.Stop()
     End Sub
 
-    Private Sub FpSpread1_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs)
+    Private Sub FpSpread1_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles FpSpread1.CellClick
         Try
             Dim spread As SheetView = FpSpread1.ActiveSheet
             DateTimePicker1.Value = CDate(spread.Cells(e.Row, 0).Text)
@@ -203,7 +203,7 @@ Partial Public Class Form_manual
         End Try
     End Sub
 
-    Private Sub Btn_Add_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Add_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Add.Click
         Dim i As Integer = 0
         Dim spread As SheetView = FpSpread1.ActiveSheet
         If spread.RowCount = 0 Then
@@ -242,7 +242,7 @@ Partial Public Class Form_manual
         spread = Nothing
     End Sub
 
-    Private Sub Btn_Edit_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Edit_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Edit.Click
         Dim spread As SheetView = FpSpread1.ActiveSheet
         ' Nothing is written unless a block is selected. The row edited is the one from the last
         ' cell click.
@@ -256,7 +256,7 @@ Partial Public Class Form_manual
         spread = Nothing
     End Sub
 
-    Private Sub Btn_Delete_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Delete_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Delete.Click
         Dim spread As SheetView = FpSpread1.ActiveSheet
         Try
             ' Only the first selection range is removed. With no selection the call throws, the
@@ -265,5 +265,52 @@ Partial Public Class Form_manual
         Catch ex As Exception
         End Try
         spread = Nothing
+    End Sub
+
+    ' Each opening shows the member's readings file afresh.
+    Private Sub Form_manual_VisibleChanged(sender As Object, e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Me.Visible Then Exit Sub
+        FpSpread1.ActiveSheet.RowCount = 0
+        ComboBox1.Items.Clear()
+        Timer1.Start()
+    End Sub
+
+    ' The event code of an event text, for the meter model: the reverse of Show_Data.
+    Private Function Event_Code(text As String) As String
+        Dim keys() As String
+        Select Case CInt(userDataSet(19))
+            Case 3000
+                keys = New String() {"not_chosen", "postmeal", "", "exercise", "stress", "attention", "plazma"}
+            Case 513
+                keys = New String() {"not_chosen", "premeal", "postmeal", "c_s"}
+            Case Else
+                keys = New String() {"not_chosen", "premeal", "postmeal", "attention"}
+        End Select
+        For code As Integer = 0 To keys.Length - 1
+            If keys(code) <> "" AndAlso Form_main.GetStr(keys(code)) = text Then Return CStr(code)
+        Next
+        Return "0"
+    End Function
+
+    ''' <summary>
+    ''' Writes the grid back to the member's readings file in the file's own form, newest first:
+    ''' "date,value in mg/dL,event code,time,A or M". Hidden rows are written as they were read.
+    ''' </summary>
+    Private Sub Btn_OK_Click(sender As System.Object, e As System.EventArgs) Handles Btn_OK.Click
+        Dim spread As SheetView = FpSpread1.ActiveSheet
+        Dim lines As New List(Of String)
+        For j As Integer = 0 To spread.RowCount - 1
+            If Not spread.Rows(j).Visible Then
+                lines.Add(String.Join(",", Enumerable.Range(0, 5).Select(Function(c) spread.Cells(j, c).Text)))
+                Continue For
+            End If
+            Dim value As Double = CDbl(spread.Cells(j, 1).Text)
+            If userDataSet(4) = 1 Then value = value * 18.0
+            lines.Add(Format(CDate(spread.Cells(j, 0).Text), "yyyy-MM-dd") & "," & Format(value, "0") & "," &
+                      Event_Code(spread.Cells(j, 2).Text) & "," & spread.Cells(j, 3).Text & "," &
+                      If(spread.Cells(j, 4).Text = Form_main.GetStr("_auto"), "A", "M"))
+        Next
+        IO.File.WriteAllText(pbs_StartPath & "\Data\" & userDataSet(3) & ".dba", String.Join(vbLf, lines) & If(lines.Count > 0, vbLf, ""))
+        DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 End Class
