@@ -252,10 +252,24 @@ Partial Public Class Form_meals
         End With
     End Sub
 
+    ''' <summary>
+    ''' The meal block's summary, the counterpart of the log book's show_log_table: shows the meal
+    ''' block for d1 to d2; once Timer1_Tick has built it, the flag has it run chart_1_summary.
+    ''' </summary>
     Public Sub conn_Device_Show(ByVal d1 As Date, ByVal d2 As Date)
+        pbb_Conn_Device_flag = True
+        Me.Show()
+        DTP_Lower.Value = d1
+        DTP_Upper.Value = d2
+        Timer1.Start()
     End Sub
 
+    ' The charts of the pickers' period.
     Private Sub chart_1_summary()
+        Form_Line_chart.Show()
+        Form_Line_chart.Main_Load()
+        Form_Line_chart.show_chart_1(pvdate_show_date(0), pvdate_show_date(1))
+        Form_Line_chart.show_chart_2(pvdate_show_date(0), pvdate_show_date(1))
     End Sub
 
 #Region "Stats_Avg"

@@ -352,6 +352,8 @@ next_step:
     ''' must run before show_Table2, which reads pvdate_show_date.
     ''' </summary>
     Public Sub show_log_table(ByVal d1 As Date, ByVal d2 As Date)
+        ' The summary is of this window's table, so it shows (and loads) first.
+        Me.Show()
         Cnv_Eng_Korea()
 
         DTP_Lower.Value = d1
@@ -368,6 +370,7 @@ next_step:
             Using PrintPreview1 As New CoolPrintPreviewDialog
                 AddHandler printDoc.PrintPage, AddressOf PrintDocument1_PrintPage
                 PrintPreview1.Document = printDoc
+                PrintPreview1.ShowDialog()
             End Using
         Catch ex As Exception
 
@@ -422,7 +425,45 @@ next_step:
         End With
     End Sub
 
+    ''' <summary>
+    ''' The summary page of show_log_table: the member and the period, the statistics that
+    ''' Change_Report_View keeps in pvi_statc with their labels, the readings out of target and the
+    ''' low ones it lists, and the two charts of Form_Line_chart.
+    ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+        ReDim pvs_Over_Date(10), pvs_Over_Time(10), pvs_Over_Value(10)
+        ReDim pvs_Low_Date(10), pvs_Low_Time(10), pvs_Low_Value(10)
+        Change_Report_View()
+        Dim g As Graphics = e.Graphics
+        Dim area As Rectangle = e.MarginBounds
+        Dim y As Single = area.Top
+        Dim shown = Function(v As String) If(userDataSet(4) = 0, v, Format(CDbl(v) / 18, "0.00"))
+        Using big As New Font("Arial", 14, FontStyle.Bold), bold As New Font("Arial", 9, FontStyle.Bold), f As New Font("Arial", 9)
+            g.DrawString(Form_main.GetStr("summary") & "  " & Lab_Name.Text, big, Brushes.Black, area.Left, y)
+            y += 30
+            g.DrawString(Form_main.GetStr("period") & " : " & pvdate_show_date(0).ToShortDateString & " ~ " & pvdate_show_date(1).ToShortDateString, f, Brushes.Black, area.Left, y)
+            y += 30
+            Dim keys() As String = {"average", "max", "min", "no_of_test_days", "no_of_test", "deviation", "within_target_percent", "within_target", "out_of_target", "no_of_low_blood_glucose", "avg_no_of_tests_per_a_day", "before_meals_target", "two_hours_after_a_meal_target", "low_blood_glucose"}
+            For k As Integer = 0 To keys.Length - 1
+                Dim x As Single = area.Left + (k \ 5) * area.Width / 3
+                g.DrawString(Form_main.GetStr(keys(k)) & " : " & pvi_statc(k), f, Brushes.Black, x, y + (k Mod 5) * 16)
+            Next
+            y += 5 * 16 + 14
+            g.DrawString(Form_main.GetStr("out_of_target"), bold, Brushes.Black, area.Left, y)
+            g.DrawString(Form_main.GetStr("low_blood_glucose"), bold, Brushes.Black, area.Left + area.Width \ 2, y)
+            For k As Integer = 0 To 10
+                If pvs_Over_Date(k) <> "" Then g.DrawString(pvs_Over_Date(k) & "  " & pvs_Over_Time(k) & "  " & shown(pvs_Over_Value(k)), f, Brushes.Black, area.Left, y + 16 + k * 15)
+                If pvs_Low_Date(k) <> "" Then g.DrawString(pvs_Low_Date(k) & "  " & pvs_Low_Time(k) & "  " & shown(pvs_Low_Value(k)), f, Brushes.Black, area.Left + area.Width \ 2, y + 16 + k * 15)
+            Next
+            y += 16 + 11 * 15 + 10
+        End Using
+        For Each chart As Image In {Form_Line_chart.PictureBox1.Image, Form_Line_chart.PictureBox2.Image}
+            If chart Is Nothing Then Continue For
+            Dim h As Single = Math.Min(chart.Height * area.Width / chart.Width, (area.Bottom - y) / 2)
+            g.DrawImage(chart, area.Left, y, h * chart.Width / chart.Height, h)
+            y += h + 10
+        Next
+        e.HasMorePages = False
     End Sub
 
     ' The period's readings as a small line graph: print_viewer prints it as the page header's
