@@ -381,7 +381,7 @@ Partial Public Class Form_report_Logbooks
         End If
     End Sub
 
-    Private Sub DTP_Lower_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTP_Lower.ValueChanged, DTP_Upper.ValueChanged '## 2009.01.13 수정 #.
+    Private Sub DTP_Lower_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) '## 2009.01.13 수정 #.
 
         Timer1.Start()
 

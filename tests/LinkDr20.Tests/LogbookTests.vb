@@ -4,18 +4,10 @@ Public Class LogbookTests
 
     Private Shared ReadOnly Main As Form_main = LinkDr20.My.MyProject.Forms.Form_main
 
-    ''' <summary>Opens the log book for the member as the program does, and builds its period.</summary>
-    Private Shared Function Open() As Form_report_Logbooks
-        Dim f As New Form_report_Logbooks
-        f.Show()
-        CallPrivate(f, "Timer1_Tick", f.Timer1, EventArgs.Empty)
-        Return f
-    End Function
-
     <Fact>
     Public Sub The_table_lists_the_period_newest_first_with_its_summary_rows()
         NewMember()
-        Using f = Open()
+        Using f = Open(Of Form_report_Logbooks)()
             Dim sheet = f.FpSpread1.ActiveSheet
             Assert.Equal(15, sheet.RowCount)
             Assert.Equal("120 250 HI 65 LO 100 180 140 95 150 138 250 65 6 8", Texts(sheet, 2))
@@ -30,7 +22,7 @@ Public Class LogbookTests
     <Fact>
     Public Sub HI_and_LO_are_grey_and_values_outside_the_target_red_its_bounds_not()
         NewMember()
-        Using f = Open()
+        Using f = Open(Of Form_report_Logbooks)()
             Dim sheet = f.FpSpread1.ActiveSheet
             Assert.Equal(Color.Gray, sheet.Cells(2, 2).ForeColor)
             Assert.Equal(Color.Gray, sheet.Cells(4, 2).ForeColor)
@@ -44,7 +36,7 @@ Public Class LogbookTests
     <Fact>
     Public Sub The_statistics_panel_counts_the_readings_of_the_period()
         NewMember()
-        Using f = Open()
+        Using f = Open(Of Form_report_Logbooks)()
             Dim stat = f.FpSpread2.ActiveSheet
             Assert.Equal("138 250 65 6 8", String.Join(" ", Enumerable.Range(0, 5).Select(Function(r) stat.Cells(r, 1).Text)))
             Assert.Equal("26 75 6 2 1", String.Join(" ", Enumerable.Range(0, 5).Select(Function(r) stat.Cells(r, 3).Text)))
@@ -56,7 +48,7 @@ Public Class LogbookTests
     <Fact>
     Public Sub Choosing_a_period_rebuilds_the_table_for_it()
         NewMember()
-        Using f = Open()
+        Using f = Open(Of Form_report_Logbooks)()
             f.Cmb_Date_Inter.SelectedIndex = 0
             CallPrivate(f, "Timer1_Tick", f.Timer1, EventArgs.Empty)
             Assert.Equal(14, f.FpSpread1.ActiveSheet.RowCount)
@@ -68,7 +60,7 @@ Public Class LogbookTests
     Public Sub In_mmol_per_litre_the_values_are_divided_by_18()
         NewMember()
         userDataSet(4) = "1"
-        Using f = Open()
+        Using f = Open(Of Form_report_Logbooks)()
             Dim sheet = f.FpSpread1.ActiveSheet
             Assert.Equal("6.67 13.89 HI 3.61 LO", String.Join(" ", Enumerable.Range(0, 5).Select(Function(r) sheet.Cells(r, 2).Text)))
             Assert.Equal("7.64", f.FpSpread2.ActiveSheet.Cells(0, 1).Text)
@@ -80,13 +72,13 @@ Public Class LogbookTests
     Public Sub Event_labels_follow_the_meter_model()
         NewMember({"2026-12-05,120,1,07:10,A", "2026-12-05,130,2,08:10,A", "2026-12-04,140,5,09:00,A", "2026-12-04,150,3,10:00,A"})
         userDataSet(19) = "3000"
-        Using f = Open()
+        Using f = Open(Of Form_report_Logbooks)()
             Dim sheet = f.FpSpread1.ActiveSheet
             Assert.Equal(3 + 5, sheet.RowCount)
             Assert.Equal({Main.GetStr("postmeal"), Main.GetStr("not_chosen"), Main.GetStr("exercise")}, {sheet.Cells(0, 3).Text, sheet.Cells(1, 3).Text, sheet.Cells(2, 3).Text})
         End Using
         userDataSet(19) = "513"
-        Using f = Open()
+        Using f = Open(Of Form_report_Logbooks)()
             Assert.Equal("120 130 140", String.Join(" ", Enumerable.Range(0, 3).Select(Function(r) f.FpSpread1.ActiveSheet.Cells(r, 2).Text)))
             Assert.Equal(3 + 5, f.FpSpread1.ActiveSheet.RowCount)
         End Using
@@ -95,7 +87,7 @@ Public Class LogbookTests
     <Fact>
     Public Sub A_period_without_readings_gives_an_empty_table()
         NewMember({})
-        Using f = Open()
+        Using f = Open(Of Form_report_Logbooks)()
             Assert.Equal(5, f.FpSpread1.ActiveSheet.RowCount)
             Assert.Equal("0", f.FpSpread2.ActiveSheet.Cells(4, 1).Text)
         End Using
@@ -112,7 +104,7 @@ Public Class LogbookTests
             Assert.Equal(DialogResult.OK, memo.DialogResult)
         End Using
         Assert.Equal("after a walk", pbs_spread_M_Str)
-        Using f = Open()
+        Using f = Open(Of Form_report_Logbooks)()
             Assert.Equal("after a walk", f.FpSpread1.ActiveSheet.Cells(0, 5).Text)
             Assert.Equal("", f.FpSpread1.ActiveSheet.Cells(1, 5).Text)
         End Using
@@ -121,7 +113,7 @@ Public Class LogbookTests
     <Fact>
     Public Sub Exit_closes_the_log_book_and_shows_the_start_window()
         NewMember()
-        Dim f = Open()
+        Dim f = Open(Of Form_report_Logbooks)()
         Main.Hide()
         CallPrivate(f, "Label12_Click", f.Lab_exit_bt, EventArgs.Empty)
         Assert.True(f.IsDisposed)

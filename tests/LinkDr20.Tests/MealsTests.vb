@@ -4,14 +4,6 @@ Public Class MealsTests
 
     Private Shared ReadOnly Main As Form_main = LinkDr20.My.MyProject.Forms.Form_main
 
-    ''' <summary>Opens the meal block for the member as the program does, and builds its period.</summary>
-    Private Shared Function Open() As Form_meals
-        Dim f As New Form_meals
-        f.Show()
-        CallPrivate(f, "Timer1_Tick", f.Timer1, EventArgs.Empty)
-        Return f
-    End Function
-
     Private Shared Function Row(ByVal sheet As FarPoint.Win.Spread.SheetView, ByVal r As Integer) As String
         Return String.Join("|", Enumerable.Range(2, sheet.ColumnCount - 2).Select(Function(c) sheet.Cells(r, c).Text))
     End Function
@@ -19,7 +11,7 @@ Public Class MealsTests
     <Fact>
     Public Sub Each_reading_sits_in_its_day_row_and_meal_slot()
         NewMember()
-        Using f = Open()
+        Using f = Open(Of Form_meals)()
             Dim sheet = f.FpSpread1.ActiveSheet
             Assert.Equal(9, sheet.ColumnCount)
             Assert.Equal("Breakfast (07:00)", sheet.ColumnHeader.Cells(0, 2).Text)
@@ -36,7 +28,7 @@ Public Class MealsTests
     Public Sub A_reading_at_a_meal_time_is_after_the_meal_and_150_minutes_later_before_the_next()
         NewMember({"2026-12-05,101,1,20:30,A", "2026-12-05,102,1,20:29,A", "2026-12-05,103,1,09:30,A",
                    "2026-12-05,104,1,09:29,A", "2026-12-05,105,1,07:00,A", "2026-12-05,106,1,06:59,A"})
-        Using f = Open()
+        Using f = Open(Of Form_meals)()
             Dim sheet = f.FpSpread1.ActiveSheet
             Assert.Equal({"106|104|103|||102|101", "|105|||||"}, {Row(sheet, 0), Row(sheet, 1)})
         End Using
@@ -48,7 +40,7 @@ Public Class MealsTests
         userDataSet(9) = "4"
         userDataSet(10) = "Breakfast/Lunch/Snack/Dinner"
         userDataSet(11) = "07:00_12:00_15:00_18:00"
-        Using f = Open()
+        Using f = Open(Of Form_meals)()
             Dim sheet = f.FpSpread1.ActiveSheet
             Assert.Equal(11, sheet.ColumnCount)
             Assert.Equal("Snack (15:00)", sheet.ColumnHeader.Cells(0, 6).Text)
@@ -59,7 +51,7 @@ Public Class MealsTests
         userDataSet(9) = "5"
         userDataSet(10) = "Breakfast/Brunch/Lunch/Snack/Dinner"
         userDataSet(11) = "07:00_10:00_13:00_16:00_19:00"
-        Using f = Open()
+        Using f = Open(Of Form_meals)()
             Dim sheet = f.FpSpread1.ActiveSheet
             Assert.Equal(13, sheet.ColumnCount)
             Assert.Equal("Dinner (19:00)", sheet.ColumnHeader.Cells(0, 10).Text)
@@ -70,7 +62,7 @@ Public Class MealsTests
     <Fact>
     Public Sub HI_LO_and_out_of_target_colours_and_the_summary_rows()
         NewMember()
-        Using f = Open()
+        Using f = Open(Of Form_meals)()
             Dim sheet = f.FpSpread1.ActiveSheet
             Assert.Equal(Color.Gray, sheet.Cells(2, 5).ForeColor)
             Assert.Equal(Color.Gray, sheet.Cells(3, 8).ForeColor)
@@ -88,7 +80,7 @@ Public Class MealsTests
     Public Sub In_mmol_per_litre_the_values_are_divided_by_18()
         NewMember()
         userDataSet(4) = "1"
-        Using f = Open()
+        Using f = Open(Of Form_meals)()
             Dim sheet = f.FpSpread1.ActiveSheet
             Assert.Equal("|6.67|||||", Row(sheet, 0))
             Assert.Equal("|||HI||3.61|", Row(sheet, 2))
@@ -101,7 +93,7 @@ Public Class MealsTests
     <Fact>
     Public Sub The_statistics_panel_and_the_period_follow_the_pickers()
         NewMember()
-        Using f = Open()
+        Using f = Open(Of Form_meals)()
             Dim stat = f.FpSpread2.ActiveSheet
             Assert.Equal("138 250 65 6 8", String.Join(" ", Enumerable.Range(0, 5).Select(Function(r) stat.Cells(r, 1).Text)))
             f.Cmb_Date_Inter.SelectedIndex = 0
@@ -114,7 +106,7 @@ Public Class MealsTests
     <Fact>
     Public Sub Log_book_and_information_labels_leave_for_their_windows()
         NewMember()
-        Dim f = Open()
+        Dim f = Open(Of Form_meals)()
         CallPrivate(f, "Label_chart_Click", f.Lab_infor, EventArgs.Empty)
         Assert.False(f.Visible)
         Assert.Equal("Form_meals", Main.parentNameOfInformationForm)

@@ -13,6 +13,14 @@ Friend Module Support
         End Try
     End Function
 
+    ''' <summary>Opens a report window for the member as the program does, and builds its period.</summary>
+    Friend Function Open(Of T As {Form, New})() As T
+        Dim f As New T
+        f.Show()
+        CallPrivate(f, "Timer1_Tick", f, EventArgs.Empty)
+        Return f
+    End Function
+
 End Module
 
 ''' <summary>A fresh program folder with a Data folder, a member and its readings.</summary>
