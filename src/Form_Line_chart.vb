@@ -46,20 +46,9 @@ Public Class Form_Line_chart
         Return If(Val(userDataSet(4)) = 0, Format(value, "0"), Format(value / 18, "0.0"))
     End Function
 
-    ' The readings dated d1 to d2 that the statistics count, oldest first.
-    Private Function Readings(ByVal d1 As Date, ByVal d2 As Date) As List(Of KeyValuePair(Of Date, Double))
-        Dim list As New List(Of KeyValuePair(Of Date, Double))
-        For i As Integer = pbs_Last_data_cnt - 1 To 0 Step -1
-            If CDate(dbRecord(i, 0)) < d1.Date Or CDate(dbRecord(i, 0)) > d2.Date Then Continue For
-            If Form_meals.is_CS_HI_LO(dbRecord, i) Then Continue For
-            list.Add(New KeyValuePair(Of Date, Double)(CDate(dbRecord(i, 0)).Add(CDate(dbRecord(i, 3)).TimeOfDay), CDbl(dbRecord(i, 1))))
-        Next
-        Return list
-    End Function
-
     ''' <summary>Chart 1: the readings dated d1 to d2 as a line over time, over the target range.</summary>
     Public Sub show_chart_1(ByVal d1 As Date, ByVal d2 As Date)
-        pvl_Readings = Readings(d1, d2)
+        pvl_Readings = Counted_Readings(d1, d2)
         Dim bmp As New Bitmap(PictureBox1.Width, PictureBox1.Height)
         Dim area As New Rectangle(50, 10, bmp.Width - 60, bmp.Height - 40)
         Dim top As Double = Math.Max(300, If(pvl_Readings.Count > 0, pvl_Readings.Max(Function(r) r.Value), 0))
@@ -88,7 +77,7 @@ Public Class Form_Line_chart
     ''' <summary>Chart 2: how many readings dated d1 to d2 lie below, within and above the target range.</summary>
     Public Sub show_chart_2(ByVal d1 As Date, ByVal d2 As Date)
         pvi_Counts = New Integer(2) {}
-        For Each r As KeyValuePair(Of Date, Double) In Readings(d1, d2)
+        For Each r As KeyValuePair(Of Date, Double) In Counted_Readings(d1, d2)
             If r.Value < CInt(pbs_Total_T(0)) Then
                 pvi_Counts(0) += 1
             ElseIf r.Value > CInt(pbs_Total_T(1)) Then

@@ -131,17 +131,23 @@ Public Module mod_Protocol
         End If
     End Sub
 
+    ' The readings dated d1 to d2 that the statistics count, oldest first.
+    Public Function Counted_Readings(ByVal d1 As Date, ByVal d2 As Date) As List(Of KeyValuePair(Of Date, Double))
+        Dim list As New List(Of KeyValuePair(Of Date, Double))
+        For i As Integer = pbs_Last_data_cnt - 1 To 0 Step -1
+            If CDate(dbRecord(i, 0)) < d1.Date Or CDate(dbRecord(i, 0)) > d2.Date Then Continue For
+            If Form_meals.is_CS_HI_LO(dbRecord, i) Then Continue For
+            list.Add(New KeyValuePair(Of Date, Double)(CDate(dbRecord(i, 0)).Add(CDate(dbRecord(i, 3)).TimeOfDay), CDbl(dbRecord(i, 1))))
+        Next
+        Return list
+    End Function
+
     ''' <summary>
     ''' The readings dated d1 to d2 that the statistics count, as a small line graph, oldest on the
     ''' left, with the target range (pbs_Total_T) as two green lines: a report's print header.
     ''' </summary>
     Public Function Glucose_Graph(ByVal size As Size, ByVal d1 As Date, ByVal d2 As Date) As Bitmap
-        Dim values As New List(Of Double)
-        For i As Integer = pbs_Last_data_cnt - 1 To 0 Step -1
-            If d1 > dbRecord(i, 0) Or d2 < dbRecord(i, 0) Then Continue For
-            If Form_meals.is_CS_HI_LO(dbRecord, i) Then Continue For
-            values.Add(CDbl(dbRecord(i, 1)))
-        Next
+        Dim values As List(Of Double) = Counted_Readings(d1, d2).Select(Function(r) r.Value).ToList()
         Dim bmp As New Bitmap(size.Width * 2, size.Height * 2)
         Dim top As Double = Math.Max(300, If(values.Count > 0, values.Max(), 0))
         Dim y = Function(v As Double) CSng(bmp.Height - 4 - v / top * (bmp.Height - 8))
