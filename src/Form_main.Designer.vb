@@ -17,9 +17,11 @@ Partial Class Form_main
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
         Me.Btn_Report = New System.Windows.Forms.Button
         Me.Btn_Admin = New System.Windows.Forms.Button
         Me.Btn_Exit = New System.Windows.Forms.Button
+        Me.Timer_Return = New System.Windows.Forms.Timer(Me.components)
         Me.SuspendLayout()
         '
         'Btn_Report
@@ -43,6 +45,10 @@ Partial Class Form_main
         Me.Btn_Exit.Size = New System.Drawing.Size(120, 40)
         Me.Btn_Exit.TabIndex = 2
         '
+        'Timer_Return
+        '
+        Me.Timer_Return.Interval = 200
+        '
         'Form_main
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
@@ -62,4 +68,5 @@ Partial Class Form_main
     Friend WithEvents Btn_Report As System.Windows.Forms.Button
     Friend WithEvents Btn_Admin As System.Windows.Forms.Button
     Friend WithEvents Btn_Exit As System.Windows.Forms.Button
+    Friend WithEvents Timer_Return As System.Windows.Forms.Timer
 End Class

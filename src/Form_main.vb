@@ -44,7 +44,16 @@ Public Class Form_main
         If f_Find_Member.ShowDialog() = DialogResult.OK Then
             Me.Hide()
             Form_report_Logbooks.Show()
+            Timer_Return.Start()
         End If
+    End Sub
+
+    ' The report windows show no Exit, so once the user has closed the last window open, this
+    ' window shows again.
+    Private Sub Timer_Return_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_Return.Tick
+        If Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Visible) Then Exit Sub
+        Timer_Return.Stop()
+        Me.Show()
     End Sub
 
     Private Sub Btn_Admin_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Admin.Click

@@ -38,4 +38,34 @@ Public Class FormMainTests
         report.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub Closing_the_log_book_that_Report_opened_shows_the_start_window_again()
+        Dim main = LinkDr20.My.MyProject.Forms.Form_main
+        main.Show()
+        NewMember()
+        Save_Member(Member("m1"))
+        ' Chooses the member in Report's modal chooser once it shows.
+        Using chooser As New Windows.Forms.Timer With {.Interval = 50}
+            AddHandler chooser.Tick, Sub()
+                                         Dim f = Application.OpenForms.OfType(Of Form_Find_Member)().FirstOrDefault()
+                                         If f Is Nothing Then Return
+                                         chooser.Stop()
+                                         f.ListBox1.SelectedIndex = 0
+                                         CallPrivate(f, "Btn_OK_Click", f.Btn_OK, EventArgs.Empty)
+                                     End Sub
+            chooser.Start()
+            CallPrivate(main, "Btn_Report_Click", main.Btn_Report, EventArgs.Empty)
+        End Using
+        Dim report = LinkDr20.My.MyProject.Forms.Form_report_Logbooks
+        Assert.True(report.Visible)
+        Assert.False(main.Visible)
+        report.Close()
+        Dim until = Date.Now.AddSeconds(3)
+        While Not main.Visible AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Assert.True(main.Visible)
+    End Sub
+
 End Class
