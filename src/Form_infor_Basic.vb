@@ -13,7 +13,7 @@ Public Class Form_infor_Basic
         Cmb_Meter.Items.AddRange(New Object() {"4000", "3000", "513"})
 
         ' A new member starts with values the reports can use, for the user to change.
-        Dim v() As String = userDataSet
+        Dim v() As String = Member_Texts()
         If Not pbb_Member_page_flag Then
             v = New String() {"", "0", "", "", "0", "0", "", "", "", "3", "Breakfast/Lunch/Dinner", "07:00_12:00_18:00", "80", "120", "80", "180", "70", "0", "", "4000"}
         End If
@@ -39,7 +39,7 @@ Public Class Form_infor_Basic
     Private Sub Btn_Save_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Save.Click
         If Txt_ID.Text.Trim() = "" Then Exit Sub
         Dim v(19) As String
-        If pbb_Member_page_flag Then Array.Copy(userDataSet, v, 20)
+        If pbb_Member_page_flag Then v = Member_Texts()
         v(0) = Txt_ID.Text.Trim()
         v(1) = CStr(Cmb_Sex.SelectedIndex)
         v(2) = Txt_Name.Text
@@ -58,7 +58,7 @@ Public Class Form_infor_Basic
         v(17) = CStr(Cmb_Summary.SelectedIndex)
         v(19) = CStr(Cmb_Meter.SelectedItem)
         Save_Member(v)
-        If pbb_Member_page_flag Then Array.Copy(v, userDataSet, 20)
+        If pbb_Member_page_flag Then Set_Member(v)
         DialogResult = DialogResult.OK
         Me.Close()
     End Sub

@@ -12,8 +12,8 @@ Public Module mod_Protocol
 
     ' The chosen member: 0 id, 1 sex, 2 name, 3 readings file base name, 4 unit, 5 default period,
     ' 9 meal times, 10 meal names, 11 meal times as HH:mm, 12-15 targets, 16 low threshold,
-    ' 17 summary kind, 19 meter model.
-    Public userDataSet(19) As String
+    ' 17 summary kind, 19 meter model. Set_Member fills it: 12-16 as numbers, the rest as texts.
+    Public userDataSet(19) As Object
 
     ' The member's readings, newest first: date, value in mg/dL, event code, time, A or M.
     Public dbRecord(5000, 4) As String
@@ -75,6 +75,22 @@ Public Module mod_Protocol
         If i < 0 Then members.Add(values) Else members(i) = values
         IO.File.WriteAllLines(Member_File(), members.Select(Function(m) String.Join(ControlChars.Tab, m)), System.Text.Encoding.UTF8)
     End Sub
+
+    ''' <summary>
+    ''' Makes a member's stored values the chosen member's. The targets and the low threshold
+    ''' (12-16) become numbers, so the reports compare them as numbers.
+    ''' </summary>
+    Public Sub Set_Member(ByVal values() As String)
+        For i As Integer = 0 To 19
+            userDataSet(i) = If(i < values.Length, values(i), "")
+            If i >= 12 AndAlso i <= 16 Then userDataSet(i) = Val(userDataSet(i))
+        Next
+    End Sub
+
+    ''' <summary>The chosen member's values as the member store holds them.</summary>
+    Public Function Member_Texts() As String()
+        Return Array.ConvertAll(userDataSet, Function(o) CStr(o))
+    End Function
 
     ''' <summary>
     ''' The print settings of both report windows: images(0), the report's graph, heads the page,

@@ -120,4 +120,23 @@ Public Class LogbookTests
         Assert.True(Main.Visible)
     End Sub
 
+    <Fact>
+    Public Sub Targets_of_a_member_chosen_with_OK_are_compared_as_numbers()
+        NewMember()
+        Dim m = Member("m1")
+        m(12) = "70"
+        m(14) = "100"
+        Save_Member(m)
+        Using chooser As New Form_Find_Member
+            CallPrivate(chooser, "Form_Find_Member_Load", chooser, EventArgs.Empty)
+            chooser.ListBox1.SelectedIndex = 0
+            CallPrivate(chooser, "Btn_OK_Click", chooser.Btn_OK, EventArgs.Empty)
+        End Using
+        Using f = Open(Of Form_report_Logbooks)()
+            Assert.Equal("95", f.FpSpread1.ActiveSheet.Cells(8, 2).Text)
+            Assert.Equal(Color.Black, f.FpSpread1.ActiveSheet.Cells(8, 2).ForeColor)
+            Assert.Equal("6", f.FpSpread2.ActiveSheet.Cells(2, 3).Text)
+        End Using
+    End Sub
+
 End Class

@@ -53,7 +53,7 @@ Friend Module Fixture
         LinkDr20.pbs_StartPath = folder
         IO.File.WriteAllLines(IO.Path.Combine(folder, "Data", "m1.dba"), If(readings, Fixture.Readings))
         Dim m = Member("m1")
-        m.CopyTo(LinkDr20.userDataSet, 0)
+        Set_Member(m)
         LinkDr20.show_Glucose_Data(folder & "\Data\m1.dba")
         Return folder
     End Function
