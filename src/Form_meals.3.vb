@@ -401,7 +401,7 @@ Partial Public Class Form_meals
     ''' <summary>
     ''' Reapplies every translated text and reloads the period list.
     ''' </summary>
-    Private Sub Cnv_Eng_Korea()
+    Friend Sub Cnv_Eng_Korea()
         Dim i As Integer
         Label1.Text = Form_main.GetStr("statistics")
 

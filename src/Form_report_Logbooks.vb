@@ -226,7 +226,7 @@ Partial Public Class Form_report_Logbooks
 #End Region
 
 #Region "Cnv_Eng_Korea"
-    Private Sub Cnv_Eng_Korea()
+    Friend Sub Cnv_Eng_Korea()
         Dim name_sex As String
 
         Label1.Text = Form_main.GetStr("statistics")

@@ -106,13 +106,17 @@ Public Class MealsTests
     <Fact>
     Public Sub Log_book_and_information_labels_leave_for_their_windows()
         NewMember()
-        Dim f = Open(Of Form_meals)()
+        Dim f = LinkDr20.My.MyProject.Forms.Form_meals
+        f.Show()
         CallPrivate(f, "Label_chart_Click", f.Lab_infor, EventArgs.Empty)
         Assert.False(f.Visible)
         Assert.Equal("Form_meals", Main.parentNameOfInformationForm)
-        Assert.True(LinkDr20.My.MyProject.Forms.Form_infor_Basic.Visible)
-        LinkDr20.My.MyProject.Forms.Form_infor_Basic.Close()
-        LinkDr20.My.MyProject.Forms.Form_meals.Close()
+        Dim info = LinkDr20.My.MyProject.Forms.Form_infor_Basic
+        Assert.True(info.Visible)
+        info.Txt_Name.Text = "Ann Kim"
+        CallPrivate(info, "Btn_Save_Click", info.Btn_Save, EventArgs.Empty)
+        Assert.True(f.Visible)
+        Assert.Equal("(m1_" & Main.GetStr("male") & ") Ann Kim", f.Lab_Name.Text)
         CallPrivate(f, "Label_bt2_Click", f.Label_bt2, EventArgs.Empty)
         Assert.True(f.IsDisposed)
         Assert.True(LinkDr20.My.MyProject.Forms.Form_report_Logbooks.Visible)
