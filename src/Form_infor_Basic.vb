@@ -64,17 +64,15 @@ Public Class Form_infor_Basic
     End Sub
 
     Private Sub Form_infor_Basic_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
-        ' The report hid itself; it comes back with the member's name and rebuilds its period with
-        ' the member's values.
+        ' The report hid itself; it comes back, and its Cnv_Eng_Korea shows the member's name and
+        ' rebuilds its period with the member's values, as after Report.
         Select Case Form_main.parentNameOfInformationForm
             Case "Form_report_Logbooks"
                 Form_report_Logbooks.Show()
                 Form_report_Logbooks.Cnv_Eng_Korea()
-                Form_report_Logbooks.Timer1.Start()
             Case "Form_meals"
                 Form_meals.Show()
                 Form_meals.Cnv_Eng_Korea()
-                Form_meals.Timer1.Start()
         End Select
     End Sub
 
