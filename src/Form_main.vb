@@ -49,9 +49,9 @@ Public Class Form_main
     End Sub
 
     ' The report windows show no Exit, so once the user has closed the last window open, this
-    ' window shows again.
+    ' window shows again. It stops once this window is back, by itself or by Hide_from.
     Private Sub Timer_Return_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_Return.Tick
-        If Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Visible) Then Exit Sub
+        If Not Visible AndAlso Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Visible) Then Exit Sub
         Timer_Return.Stop()
         Me.Show()
     End Sub
