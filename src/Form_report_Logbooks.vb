@@ -175,6 +175,7 @@ Partial Public Class Form_report_Logbooks
             ' userDataSet(17) chooses between the Form_meals view and the log table for the
             ' summary.
             If CInt(userDataSet(17)) = 0 Then
+                Me.Close()
                 Form_meals.conn_Device_Show(DTP_Lower.Value, DTP_Upper.Value)
             Else
                 show_log_table(DTP_Lower.Value, DTP_Upper.Value)

@@ -23,21 +23,24 @@ Public Class ChartTests
     End Sub
 
     <Fact>
-    Public Sub Meal_block_summary_charts_its_period_once_the_table_is_built()
+    Public Sub Log_book_summary_leaves_for_the_meal_block_and_charts_its_period_in_front()
         NewMember()
-        Using meals As New Form_meals
-            meals.Show()
-            meals.conn_Device_Show(New Date(2026, 12, 1), New Date(2026, 12, 5))
-            CallPrivate(meals, "Timer1_Tick", meals.Timer1, EventArgs.Empty)
-            Assert.False(pbb_Conn_Device_flag)
-            Assert.Equal(7 + 5, meals.FpSpread1.ActiveSheet.RowCount)
-            Dim chart = Forms.Form_Line_chart
-            Assert.True(chart.Visible)
-            Assert.Equal(7, chart.pvl_Readings.Count)
-            Assert.Equal({1, 5, 1}, chart.pvi_Counts)
-            chart.Close()
-            Forms.Form_report_Logbooks.Close()
-        End Using
+        Dim log = Forms.Form_report_Logbooks
+        log.Show()
+        log.DTP_Lower.Value = New Date(2026, 12, 1)
+        CallPrivate(log, "Label_chart_Click", log.Lab_Summ, EventArgs.Empty)
+        Assert.False(log.Visible)
+        Dim meals = Forms.Form_meals
+        CallPrivate(meals, "Timer1_Tick", meals.Timer1, EventArgs.Empty)
+        Assert.False(pbb_Conn_Device_flag)
+        Assert.Equal(7 + 5, meals.FpSpread1.ActiveSheet.RowCount)
+        Dim chart = Forms.Form_Line_chart
+        Assert.True(chart.Visible And chart.TopMost)
+        Assert.Equal(7, chart.pvl_Readings.Count)
+        Assert.Equal({1, 5, 1}, chart.pvi_Counts)
+        chart.Close()
+        Forms.Form_report_Logbooks.Close()
+        meals.Close()
     End Sub
 
     <Fact>
