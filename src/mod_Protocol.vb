@@ -137,9 +137,9 @@ Public Module mod_Protocol
             ' 초기화 하기. 
             If Cmb_Date_Inter.SelectedIndex = userDataSet(5) Then
                 ' Setting SelectedIndex to the value it already has raises no
-                ' SelectedIndexChanged, so it is moved to 5 and back to force the period to
-                ' reload after a manual entry.
-                Cmb_Date_Inter.SelectedIndex = 5
+                ' SelectedIndexChanged, so it is moved to 5 (0 when the member's period is 5) and
+                ' back to force the period to reload after a manual entry.
+                Cmb_Date_Inter.SelectedIndex = If(CInt(userDataSet(5)) = 5, 0, 5)
                 Cmb_Date_Inter.SelectedIndex = userDataSet(5)
             Else
                 Cmb_Date_Inter.SelectedIndex = userDataSet(5)

@@ -75,6 +75,25 @@ Public Class ManualTests
     End Sub
 
     <Fact>
+    Public Sub Saving_a_manual_reading_rebuilds_the_log_book_when_the_period_is_All()
+        NewMember()
+        Using log = Open(Of Form_report_Logbooks)(), entry As New Windows.Forms.Timer With {.Interval = 50}
+            ' Adds a reading in Manual's modal window once it shows the readings, and saves.
+            AddHandler entry.Tick, Sub()
+                                       Dim f = LinkDr20.My.MyProject.Forms.Form_manual
+                                       If Not f.Visible OrElse f.FpSpread1.ActiveSheet.RowCount = 0 Then Return
+                                       entry.Stop()
+                                       Add(f, New Date(2026, 12, 15), "14:05")
+                                       CallPrivate(f, "Btn_OK_Click", f.Btn_OK, EventArgs.Empty)
+                                   End Sub
+            entry.Start()
+            CallPrivate(log, "Label_chart_Click", log.Lab_manual, EventArgs.Empty)
+            CallPrivate(log, "Timer1_Tick", log.Timer1, EventArgs.Empty)
+            Assert.Equal("14:05", log.FpSpread1.ActiveSheet.Cells(0, 1).Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub In_mmol_per_litre_a_value_shown_and_entered_is_stored_in_mg_per_dL()
         NewMember()
         userDataSet(4) = "1"
