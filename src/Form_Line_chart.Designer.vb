@@ -76,7 +76,6 @@ Partial Class Form_Line_chart
         Me.MaximizeBox = False
         Me.Name = "Form_Line_chart"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.TopMost = True
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -176,6 +176,14 @@ Partial Public Class Form_meals
         AddHandler DTP_Upper.ValueChanged, AddressOf DTP_Lower_ValueChanged
     End Sub
 
+    ' Closing this window closes the chart window that its summary showed, as Windows does with
+    ' the forms a form owns; under Mono they would stay open and unseen.
+    Private Sub Form_meals_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        For Each f As Form In OwnedForms
+            f.Close()
+        Next
+    End Sub
+
     ' The six menu labels, as the log book's Label_chart_Click does for them, for this window.
     Private Sub Label_chart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label_chart.Click, Lab_table.Click, Lab_Pinter.Click, Lab_infor.Click, Lab_manual.Click, Lab_Summ.Click
         If sender Is Label_chart Then
@@ -264,8 +272,9 @@ Partial Public Class Form_meals
         Timer1.Start()
     End Sub
 
-    ' The charts of the pickers' period.
+    ' The charts of the pickers' period, in front of this window.
     Private Sub chart_1_summary()
+        Form_Line_chart.Owner = Me
         Form_Line_chart.Show()
         Form_Line_chart.Main_Load()
         Form_Line_chart.show_chart_1(pvdate_show_date(0), pvdate_show_date(1))

@@ -35,12 +35,14 @@ Public Class ChartTests
         Assert.False(pbb_Conn_Device_flag)
         Assert.Equal(7 + 5, meals.FpSpread1.ActiveSheet.RowCount)
         Dim chart = Forms.Form_Line_chart
-        Assert.True(chart.Visible And chart.TopMost)
+        Assert.True(chart.Visible)
+        Assert.Same(meals, chart.Owner)
         Assert.Equal(7, chart.pvl_Readings.Count)
         Assert.Equal({1, 5, 1}, chart.pvi_Counts)
-        chart.Close()
-        Forms.Form_report_Logbooks.Close()
         meals.Close()
+        Assert.False(chart.Visible)
+        Assert.True(Forms.Form_report_Logbooks.Visible)
+        Forms.Form_report_Logbooks.Close()
     End Sub
 
     <Fact>
