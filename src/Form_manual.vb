@@ -88,8 +88,9 @@ Partial Public Class Form_manual
 
             Try
                 ' This tests the raw event code before it is replaced by text below. Rows with
-                ' code 3 stay in the grid and in the selection indices, but they are never shown.
-                If spread.Cells(j, 2).Text = 3 Then
+                ' code 3 stay in the grid and in the selection indices, but they are never shown,
+                ' except for model 3000, where code 3 is exercise, an event the user can pick.
+                If spread.Cells(j, 2).Text = 3 And CInt(userDataSet(19)) <> 3000 Then
                     spread.Rows(j).Visible = False
                     Continue For
                 End If
@@ -171,10 +172,10 @@ Partial Public Class Form_manual
 
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Console.WriteLine("------------------ Timer1_Tick")
-        Show_Data()
-        ' Show_Data adds combo items on every call, so the timer is stopped to make it run only
-        ' once.
+        ' Show_Data adds combo items on every call, so the timer is stopped first to make it run
+        ' only once, even while its message box pumps messages.
         Timer1.Stop()
+        Show_Data()
     End Sub
 
     Private Sub FpSpread1_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles FpSpread1.CellClick
@@ -231,6 +232,8 @@ Partial Public Class Form_manual
             ' If no row is older, i equals RowCount and the new reading is appended at the bottom.
             spread.RowCount += 1
         End Try
+        ' The clicked reading that Btn_Edit writes to moves down with the rows below the new one.
+        If i <= pvi_spread_row Then pvi_spread_row += 1
         spread.Cells(i, 0).Text = DateTimePicker1.Value.ToShortDateString
         spread.Cells(i, 1).Text = NumericUpDown1.Value
         spread.Cells(i, 2).Text = ComboBox1.SelectedItem
@@ -262,6 +265,8 @@ Partial Public Class Form_manual
             ' Only the first selection range is removed. With no selection the call throws, the
             ' exception is ignored, and nothing changes.
             spread.RemoveRows(spread.GetSelection(0).Row, spread.GetSelection(0).RowCount)
+            ' The rows below move up, so Btn_Edit waits for the next click to know its row.
+            Btn_Edit.Enabled = False
         Catch ex As Exception
         End Try
         spread = Nothing

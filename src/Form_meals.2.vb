@@ -33,11 +33,11 @@ Partial Public Class Form_meals
         Dim ps_pat_pat_input(3000, 10, 200) As String
         Dim ps_pat_pat_input_id(3000, 10, 200) As String
         Dim ps_pat_pat_Value(3000, 10, 200) As String
-        Dim ps_meal_event(1000, 30, 200) As String
-        ' Per-day, per-slot reading counts, kept as text. An unset entry converts to 0 when used
-        ' as an index, and += 1 turns it into "1", "2" and so on through implicit conversion. The
-        ' slot index runs 0 to 10, which covers the eleven slots produced by five boundary times.
-        Dim pa_meal_counter(2000, 10) As String
+        Dim ps_meal_event(3000, 10, 200) As String
+        ' Per-day, per-slot reading counts, kept as numbers so that the print pass compares them
+        ' as numbers. The slot index runs 0 to 10, which covers the eleven slots produced by five
+        ' boundary times.
+        Dim pa_meal_counter(3000, 10) As Integer
         Dim pa_Last_index As Integer
         Try
 
@@ -51,11 +51,11 @@ Partial Public Class Form_meals
                 Console.WriteLine("pbs_Datas(" & CStr(i) & ") ******************** " & userDataSet(i))
             Next
             Console.WriteLine("pbs_Datas(17) ******************** " & userDataSet(19))
-            ' Seeds pvdate_Last_Restore_date with the date of the first in-range record whose
-            ' event code is not 3. pvi_z starts at 0 and the new-day branch increments it before
-            ' writing. Seeding makes the main loop's first matching reading take the same-day
-            ' branch and land in day slot 0. When no record qualifies, the date from the previous
-            ' call stays in place.
+            ' Seeds pvdate_Last_Restore_date with the date of the first in-range record that the
+            ' main loop places: event code not 5 for model 3000, not 3 otherwise. pvi_z starts at
+            ' 0 and the new-day branch increments it before writing. Seeding makes the main loop's
+            ' first matching reading take the same-day branch and land in day slot 0. When no
+            ' record qualifies, the date from the previous call stays in place.
             For i = 0 To pbs_Last_data_cnt - 1 Step 1
                 ' Update only repaints regions that are already invalidated and does not process
                 ' input messages. The form stays unresponsive to clicks until this method returns.
@@ -67,15 +67,14 @@ Partial Public Class Form_meals
                 If (pvdate_show_date(0) > CDate(dbRecord(i, 0))) Or (pvdate_show_date(1) < CDate(dbRecord(i, 0))) Then
                     'do nothing
                 Else
-                    ' Both arms apply the same code-3 test, so every model gets the same seed. A
-                    ' change meant for model 4000 alone belongs only in this arm.
-                    If userDataSet(19) = 4000 Then
+                    ' Each arm skips the code that the main loop skips for its models.
+                    If userDataSet(19) <> 3000 Then
                         If CInt(dbRecord(i, 2)) <> 3 Then
                             pvdate_Last_Restore_date = CDate(dbRecord(i, 0))
                             Exit For
                         End If
                     Else
-                        If CInt(dbRecord(i, 2)) <> 3 Then
+                        If CInt(dbRecord(i, 2)) <> 5 Then
                             pvdate_Last_Restore_date = CDate(dbRecord(i, 0))
                             Exit For
                         End If

@@ -35,8 +35,8 @@ Partial Public Class Form_meals
 
     ''' <summary>
     ''' Locks headers and rows and fills the translated labels in columns 0, 2 and 4.
-    ''' Change_Report_View then fills the value columns 1, 3 and 5. Any exception from it is
-    ''' ignored, and the value cells keep whatever they held before.
+    ''' Change_Report_View then fills the value columns 1, 3 and 5. When it throws, the value
+    ''' cells are cleared, so that no earlier period's values show as this one's.
     ''' </summary>
     Private Sub stati_spread()
 
@@ -75,7 +75,11 @@ Partial Public Class Form_meals
         Try
             Change_Report_View()
         Catch ex As Exception
-
+            For i = 0 To pvsheet.RowCount - 1
+                pvsheet.Cells(i, 1).Text = ""
+                pvsheet.Cells(i, 3).Text = ""
+                pvsheet.Cells(i, 5).Text = ""
+            Next
         End Try
 
         pvsheet = Nothing
@@ -328,18 +332,19 @@ Partial Public Class Form_meals
 
         ' userDataSet(4) = 0 selects mg/dL. Any other value divides by 18 for mmol/L, so 180 mg/dL
         ' shows as 10.00.
+        ' With no counted reading, average, max, min and the ratios below stay blank.
         If CDbl(userDataSet(4)) = 0 Then                         '<--- mg/dl
-            pvsheet.Cells(0, 1).Text = Format(X1 / cnt_ok_i, "0")
-            pvsheet.Cells(1, 1).Text = X2
-            pvsheet.Cells(2, 1).Text = minDate
+            pvsheet.Cells(0, 1).Text = If(cnt_ok_i = 0, "", Format(X1 / cnt_ok_i, "0"))
+            pvsheet.Cells(1, 1).Text = If(cnt_ok_i = 0, "", CStr(X2))
+            pvsheet.Cells(2, 1).Text = If(cnt_ok_i = 0, "", CStr(minDate))
             ' Adds the first day, which the seed loop recorded without counting.
-            pvsheet.Cells(3, 1).Text = cnt_diff_dates_i + 1
+            pvsheet.Cells(3, 1).Text = If(cnt_ok_i = 0, 0, cnt_diff_dates_i + 1)
             pvsheet.Cells(4, 1).Text = cnt_ok_i
         Else                                                     '<--- mmol/l
-            pvsheet.Cells(0, 1).Text = Format(X1 / cnt_ok_i / 18, "0.00")
-            pvsheet.Cells(1, 1).Text = Format(X2 / 18, "0.00")
-            pvsheet.Cells(2, 1).Text = Format(minDate / 18, "0.00")
-            pvsheet.Cells(3, 1).Text = cnt_diff_dates_i + 1
+            pvsheet.Cells(0, 1).Text = If(cnt_ok_i = 0, "", Format(X1 / cnt_ok_i / 18, "0.00"))
+            pvsheet.Cells(1, 1).Text = If(cnt_ok_i = 0, "", Format(X2 / 18, "0.00"))
+            pvsheet.Cells(2, 1).Text = If(cnt_ok_i = 0, "", Format(minDate / 18, "0.00"))
+            pvsheet.Cells(3, 1).Text = If(cnt_ok_i = 0, 0, cnt_diff_dates_i + 1)
             pvsheet.Cells(4, 1).Text = cnt_ok_i
         End If
 
@@ -375,9 +380,9 @@ Partial Public Class Form_meals
 
         ' The deviation cell is the minimum as a percentage of the maximum. For example, 70 and
         ' 200 give 35. The ratio has no unit, so it is not converted.
-        pvsheet.Cells(0, 3).Text = Format(minDate / X2 * 100, "0")
+        pvsheet.Cells(0, 3).Text = If(cnt_ok_i = 0, "", Format(minDate / X2 * 100, "0"))
         ' For example, 45 of 60 readings within target gives 75.
-        pvsheet.Cells(1, 3).Text = Format(taget_s_is / cnt_ok_i * 100, "0")
+        pvsheet.Cells(1, 3).Text = If(cnt_ok_i = 0, "", Format(taget_s_is / cnt_ok_i * 100, "0"))
         pvsheet.Cells(2, 3).Text = taget_s_is
         ' Everything counted that is not within target, whether above or below.
         pvsheet.Cells(3, 3).Text = cnt_ok_i - taget_s_is
@@ -447,7 +452,7 @@ Partial Public Class Form_meals
 
             ' The bold headline font is applied only when MyLangIdx is 1.
             If Form_main.MyLangIdx = 1 Then
-                Label2.Font = New System.Drawing.Font("HY헤드라인M", 13.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+                .Font = New System.Drawing.Font("HY헤드라인M", 13.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
             End If
             .Text = Form_main.GetStr("diabetes_management_software")
 

@@ -70,8 +70,6 @@ Partial Public Class Form_report_Logbooks
                                 pvs_meal_event = Form_main.GetStr("not_chosen")
                         End Select
                     Else
-                        ' This Select has no Case Else. An unlisted code keeps the event text from
-                        ' the previous record, because pvs_meal_event is a field.
                         Select Case dbRecord(i, 2)
                             Case 0
                                 pvs_meal_event = Form_main.GetStr("not_chosen")
@@ -81,6 +79,8 @@ Partial Public Class Form_report_Logbooks
                                 pvs_meal_event = Form_main.GetStr("postmeal")
                             Case 3
                                 pvs_meal_event = Form_main.GetStr("c_s")
+                            Case Else
+                                pvs_meal_event = Form_main.GetStr("not_chosen")
                         End Select
 
                     End If
@@ -183,7 +183,7 @@ next_step:
                 pvi_reading_cnt = pvi_reading_cnt + 1
                 If pvi_value >= pvd_max Then pvd_max = pvi_value
                 ' pvd_min starts at 1000 and pvd_max at 0. With no numeric readings in range they
-                ' stay that way, and the average divides 0 by 0.
+                ' stay that way, so the average, max and min are then left blank.
                 If pvi_value <= pvd_min Then pvd_min = pvi_value
                 ' CInt rounds the bounds here, while the red marking compares unrounded values.
                 If CInt(pbs_Total_T(0)) <= pvi_value And CInt(pbs_Total_T(1)) >= pvi_value Then
@@ -203,9 +203,9 @@ next_step:
             .Cells(.RowCount - 1, 0).Text = Form_main.GetStr("no_of_readings")
             ' The average is rounded to a whole number. For example, readings of 100, 150 and 200
             ' give 150.
-            .Cells(.RowCount - 5, 2).Value = Format(pvi_Total / pvi_reading_cnt, "0")
-            .Cells(.RowCount - 4, 2).Value = pvd_max
-            .Cells(.RowCount - 3, 2).Value = pvd_min
+            .Cells(.RowCount - 5, 2).Value = If(pvi_reading_cnt = 0, "", Format(pvi_Total / pvi_reading_cnt, "0"))
+            .Cells(.RowCount - 4, 2).Value = If(pvi_reading_cnt = 0, "", CStr(pvd_max))
+            .Cells(.RowCount - 3, 2).Value = If(pvi_reading_cnt = 0, "", CStr(pvd_min))
             .Cells(.RowCount - 2, 2).Value = pvi_In_Target_range
             .Cells(.RowCount - 1, 2).Value = pvi_reading_cnt
 

@@ -76,7 +76,8 @@ Partial Public Class Form_report_Logbooks
                     '결과 출력
                     Try
                         '마크가 있는것만을 대상으로 하여야 한다.
-                        If CInt(dbRecord(i_A, 2)) = 5 Then Continue For
+                        ' The readings that the loop below leaves out are not the first day either.
+                        If Form_meals.is_CS_HI_LO(dbRecord, i_A) = True Then Continue For
 
                         pvdate_Last_Restore_date = dbRecord(i_A, 0)
                         '3. 첫번째 for 에서 임계정의 첫번째 값을 찾아야 한다.
@@ -280,19 +281,19 @@ Partial Public Class Form_report_Logbooks
         With FpSpread2.ActiveSheet
             If userDataSet(4) = 0 Then
                 ' userDataSet(4) = 0 shows mg/dL; any other value divides by 18 for mmol/L (180
-                ' mg/dL → 10.00). With no readings in range, i_cnt is 0 and the average is NaN,
-                ' with no exception raised.
-                .Cells(0, 1).Text = Format(dbl_Sum / i_cnt, "0")
-                .Cells(1, 1).Text = dbl_Max
-                .Cells(2, 1).Text = dbl_min
+                ' mg/dL → 10.00). With no readings in range, i_cnt is 0, and the average, max,
+                ' min and the ratios below stay blank.
+                .Cells(0, 1).Text = If(i_cnt = 0, "", Format(dbl_Sum / i_cnt, "0"))
+                .Cells(1, 1).Text = If(i_cnt = 0, "", CStr(dbl_Max))
+                .Cells(2, 1).Text = If(i_cnt = 0, "", CStr(dbl_min))
                 ' Adds 1 because the first day was seeded, not counted.
-                .Cells(3, 1).Text = i_max + 1
+                .Cells(3, 1).Text = If(i_cnt = 0, 0, i_max + 1)
                 .Cells(4, 1).Text = i_cnt
             Else
-                .Cells(0, 1).Text = Format(dbl_Sum / i_cnt / 18, "0.00")
-                .Cells(1, 1).Text = Format(dbl_Max / 18, "0.00")
-                .Cells(2, 1).Text = Format(dbl_min / 18, "0.00")
-                .Cells(3, 1).Text = i_max + 1
+                .Cells(0, 1).Text = If(i_cnt = 0, "", Format(dbl_Sum / i_cnt / 18, "0.00"))
+                .Cells(1, 1).Text = If(i_cnt = 0, "", Format(dbl_Max / 18, "0.00"))
+                .Cells(2, 1).Text = If(i_cnt = 0, "", Format(dbl_min / 18, "0.00"))
+                .Cells(3, 1).Text = If(i_cnt = 0, 0, i_max + 1)
                 .Cells(4, 1).Text = i_cnt
             End If
 
@@ -327,9 +328,9 @@ Partial Public Class Form_report_Logbooks
             Next
 
             ' Lowest as a percent of highest. For example, 60 and 240 give 25.
-            .Cells(0, 3).Text = Format(dbl_min / dbl_Max * 100, "0")
+            .Cells(0, 3).Text = If(i_cnt = 0, "", Format(dbl_min / dbl_Max * 100, "0"))
             ' For example, 9 of 12 readings on target give 75.
-            .Cells(1, 3).Text = Format(i_Target_cnt / i_cnt * 100, "0")
+            .Cells(1, 3).Text = If(i_cnt = 0, "", Format(i_Target_cnt / i_cnt * 100, "0"))
             .Cells(2, 3).Text = i_Target_cnt
             ' Covers readings both below and above the target.
             .Cells(3, 3).Text = i_cnt - i_Target_cnt

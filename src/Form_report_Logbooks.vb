@@ -274,7 +274,7 @@ Partial Public Class Form_report_Logbooks
         With Label_Sub_Title
             .Font = New Font("Microsoft Sans Serif", 13.25, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
             If Form_main.MyLangIdx = 1 Then                 '- Korea 사용자 선택언어가 Korea 인 경우 Font 변경
-                Label2.Font = New Font("HY헤드라인M", 13.25, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                .Font = New Font("HY헤드라인M", 13.25, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
             End If
             .Text = Form_main.GetStr("diabetes_management_software")  '    Korea 사용자 선택언어의 Text 가져오기
         End With

@@ -89,7 +89,18 @@ Public Class LogbookTests
         NewMember({})
         Using f = Open(Of Form_report_Logbooks)()
             Assert.Equal(5, f.FpSpread1.ActiveSheet.RowCount)
-            Assert.Equal("0", f.FpSpread2.ActiveSheet.Cells(4, 1).Text)
+            Dim stat = f.FpSpread2.ActiveSheet
+            Assert.Equal("|||0|0", String.Join("|", Enumerable.Range(0, 5).Select(Function(r) stat.Cells(r, 1).Text)))
+            Assert.Equal("|", stat.Cells(0, 3).Text & "|" & stat.Cells(1, 3).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub The_day_count_starts_at_the_first_counted_reading()
+        NewMember({"2026-12-05,122,3,08:00,A", "2026-12-04,140,1,08:00,A", "2026-12-03,130,0,09:00,M"})
+        userDataSet(19) = "3000"
+        Using f = Open(Of Form_report_Logbooks)()
+            Assert.Equal("2", f.FpSpread2.ActiveSheet.Cells(3, 1).Text)
         End Using
     End Sub
 

@@ -117,6 +117,8 @@ Public Class ManualTests
             Dim main = LinkDr20.My.MyProject.Forms.Form_main
             Assert.Equal({"not_chosen", "postmeal", "exercise", "stress"}.Select(Function(k) main.GetStr(k)), f.ComboBox1.Items.Cast(Of String)())
             Assert.Equal(main.GetStr("plazma"), f.FpSpread1.ActiveSheet.Cells(5, 2).Text)
+            Assert.True(f.FpSpread1.ActiveSheet.Rows(2).Visible)
+            Assert.Equal(main.GetStr("exercise"), f.FpSpread1.ActiveSheet.Cells(2, 2).Text)
             Assert.Equal(readings, Saved(f))
         End Using
     End Sub
@@ -136,6 +138,22 @@ Public Class ManualTests
             f.NumericUpDown1.Value = 240
             CallPrivate(f, "Btn_Edit_Click", f.Btn_Edit, EventArgs.Empty)
             Assert.Equal("2026-12-05,240,2,09:00,M", Saved(f)(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Edit_writes_to_the_clicked_reading_after_an_add_and_waits_for_a_click_after_a_delete()
+        NewMember()
+        Using f = Opened()
+            Dim sheet = f.FpSpread1.ActiveSheet
+            CallPrivate(f, "FpSpread1_CellClick", f.FpSpread1, New CellClickEventArgs(1, 0, MouseButtons.Left, False, False))
+            Add(f, New Date(2026, 12, 6), "08:00")
+            f.NumericUpDown1.Value = 240
+            CallPrivate(f, "Btn_Edit_Click", f.Btn_Edit, EventArgs.Empty)
+            Assert.Equal("100 120 240", String.Join(" ", Enumerable.Range(0, 3).Select(Function(r) sheet.Cells(r, 1).Text)))
+            sheet.AddSelection(2, 0, 1, 1)
+            CallPrivate(f, "Btn_Delete_Click", f.Btn_Delete, EventArgs.Empty)
+            Assert.False(f.Btn_Edit.Enabled)
         End Using
     End Sub
 

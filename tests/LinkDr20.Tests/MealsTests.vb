@@ -35,6 +35,33 @@ Public Class MealsTests
     End Sub
 
     <Fact>
+    Public Sub A_day_takes_as_many_rows_as_its_fullest_slot()
+        NewMember({"2026-12-05,150,1,07:50,A", "2026-12-05,145,1,07:45,A", "2026-12-05,140,1,07:40,A", "2026-12-05,135,1,07:35,A",
+                   "2026-12-05,130,1,07:30,A", "2026-12-05,125,1,07:25,A", "2026-12-05,120,1,07:20,A", "2026-12-05,115,1,07:15,A",
+                   "2026-12-05,110,1,07:10,A", "2026-12-05,105,1,07:05,A", "2026-12-05,99,1,06:30,A", "2026-12-05,98,1,06:00,A"})
+        Using f = Open(Of Form_meals)()
+            Dim sheet = f.FpSpread1.ActiveSheet
+            Assert.Equal(10 + 5, sheet.RowCount)
+            Assert.Equal("|105|||||", Row(sheet, 9))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Model_3000_starts_its_first_day_at_the_first_reading_it_places()
+        NewMember({"2026-12-05,122,3,08:00,A", "2026-12-04,140,1,08:00,A"})
+        userDataSet(19) = "3000"
+        Using f = Open(Of Form_meals)()
+            Assert.Equal({"|122|||||", "|140|||||"}, {Row(f.FpSpread1.ActiveSheet, 0), Row(f.FpSpread1.ActiveSheet, 1)})
+        End Using
+        NewMember({"2026-12-05,124,5,08:00,A", "2026-12-04,140,1,08:00,A"})
+        userDataSet(19) = "3000"
+        Using f = Open(Of Form_meals)()
+            Assert.Equal(1 + 5, f.FpSpread1.ActiveSheet.RowCount)
+            Assert.Equal("|140|||||", Row(f.FpSpread1.ActiveSheet, 0))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Four_and_five_meal_times_give_their_own_columns()
         NewMember({"2026-12-05,101,1,21:00,A", "2026-12-05,102,1,17:30,A", "2026-12-05,103,1,15:00,A"})
         userDataSet(9) = "4"
@@ -100,6 +127,23 @@ Public Class MealsTests
             CallPrivate(f, "Timer1_Tick", f.Timer1, EventArgs.Empty)
             Assert.Equal(7 + 5, f.FpSpread1.ActiveSheet.RowCount)
             Assert.Equal("7", stat.Cells(4, 1).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Statistics_without_counted_readings_or_with_an_unreadable_one_are_blank()
+        NewMember({"2026-12-05,601,1,08:00,A", "2026-12-04,19,1,08:00,A"})
+        Using f = Open(Of Form_meals)()
+            Dim stat = f.FpSpread2.ActiveSheet
+            Assert.Equal("|||0|0", String.Join("|", Enumerable.Range(0, 5).Select(Function(r) stat.Cells(r, 1).Text)))
+            Assert.Equal("|", stat.Cells(0, 3).Text & "|" & stat.Cells(1, 3).Text)
+        End Using
+        NewMember()
+        Using f = Open(Of Form_meals)()
+            IO.File.WriteAllLines(pbs_StartPath & "\Data\m1.dba", {"2026-12-05,120,1,07:10,A", "2026-12-04,130,1,7h10,A"})
+            show_Glucose_Data(pbs_StartPath & "\Data\m1.dba")
+            CallPrivate(f, "Timer1_Tick", f.Timer1, EventArgs.Empty)
+            Assert.Equal("||||", String.Join("|", Enumerable.Range(0, 5).Select(Function(r) f.FpSpread2.ActiveSheet.Cells(r, 1).Text)))
         End Using
     End Sub
 
