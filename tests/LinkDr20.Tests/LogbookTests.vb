@@ -90,7 +90,7 @@ Public Class LogbookTests
         Using f = Open(Of Form_report_Logbooks)()
             Assert.Equal(5, f.FpSpread1.ActiveSheet.RowCount)
             Dim stat = f.FpSpread2.ActiveSheet
-            Assert.Equal("|||0|0", String.Join("|", Enumerable.Range(0, 5).Select(Function(r) stat.Cells(r, 1).Text)))
+            Assert.Equal("   0 0", Texts(stat, 1))
             Assert.Equal("|", stat.Cells(0, 3).Text & "|" & stat.Cells(1, 3).Text)
         End Using
     End Sub

@@ -135,7 +135,7 @@ Public Class MealsTests
         NewMember({"2026-12-05,601,1,08:00,A", "2026-12-04,19,1,08:00,A"})
         Using f = Open(Of Form_meals)()
             Dim stat = f.FpSpread2.ActiveSheet
-            Assert.Equal("|||0|0", String.Join("|", Enumerable.Range(0, 5).Select(Function(r) stat.Cells(r, 1).Text)))
+            Assert.Equal("   0 0", Texts(stat, 1))
             Assert.Equal("|", stat.Cells(0, 3).Text & "|" & stat.Cells(1, 3).Text)
         End Using
         NewMember()
@@ -143,7 +143,7 @@ Public Class MealsTests
             IO.File.WriteAllLines(pbs_StartPath & "\Data\m1.dba", {"2026-12-05,120,1,07:10,A", "2026-12-04,130,1,7h10,A"})
             show_Glucose_Data(pbs_StartPath & "\Data\m1.dba")
             CallPrivate(f, "Timer1_Tick", f.Timer1, EventArgs.Empty)
-            Assert.Equal("||||", String.Join("|", Enumerable.Range(0, 5).Select(Function(r) f.FpSpread2.ActiveSheet.Cells(r, 1).Text)))
+            Assert.Equal("    ", Texts(f.FpSpread2.ActiveSheet, 1))
         End Using
     End Sub
 
