@@ -463,12 +463,12 @@ Partial Public Class Form_meals
         Me.Cmb_Date_Inter.SelectedIndex = userDataSet(5)
 
     End Sub
-    Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click
+    Private Sub Lab_exit_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click
         ' Closes this form before Form_main.Hide_from runs.
         Me.Close()
         Form_main.Hide_from()
     End Sub
-    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_admin_bt.Click
+    Private Sub Lab_admin_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_admin_bt.Click
         Form_Admin.Show()
     End Sub
     Private Sub Lab_Report_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Report_bt.Click

@@ -286,12 +286,12 @@ Partial Public Class Form_report_Logbooks
     '/==================Cnv_Eng_Korea/End Sub==================
 #End Region
 
-    Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click
+    Private Sub Lab_exit_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_exit_bt.Click
         Me.Close()
         Form_main.Hide_from()
     End Sub
 
-    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_admin_bt.Click
+    Private Sub Lab_admin_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_admin_bt.Click
         Form_Admin.Show()
     End Sub
 

@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class xxxxxForm_Tgl
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub xxxxxForm_Tgl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 End Class

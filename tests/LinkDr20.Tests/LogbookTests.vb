@@ -126,7 +126,7 @@ Public Class LogbookTests
         NewMember()
         Dim f = Open(Of Form_report_Logbooks)()
         Main.Hide()
-        CallPrivate(f, "Label12_Click", f.Lab_exit_bt, EventArgs.Empty)
+        CallPrivate(f, "Lab_exit_bt_Click", f.Lab_exit_bt, EventArgs.Empty)
         Assert.True(f.IsDisposed)
         Assert.True(Main.Visible)
     End Sub
