@@ -21,11 +21,10 @@ Partial Public Class Form_report_Logbooks
     Private pvi_Taget_R() As Integer
 
     Public Sub Change_Report_View()
-        Dim i_A, i_B, i_Target_cnt, i_Low_cnt, i_cnt, i_max As Integer
-        Dim dbl_Sum, dbl_Sum_U2, dbl_Max, dbl_min As Double
-        Dim dbl_SDst(4) As Integer
+        Dim i_A, i_Over_cnt, i_Target_cnt, i_Low_cnt, i_cnt, i_date_change_cnt As Integer
+        Dim dbl_Sum, dbl_Max, dbl_min As Double
         Dim pvdateTimer As Date
-        Dim str_ListBox_Data As String
+        Dim str_year As String
 
         'Target 설정
         If userDataSet(12) >= userDataSet(14) Then
@@ -131,7 +130,7 @@ Partial Public Class Form_report_Logbooks
                     ' Counts changes of date between consecutive kept readings. It equals distinct
                     ' days minus one only when readings of the same date are adjacent. For
                     ' example, days 1,1,2,3 give 2, and the summary shows 3.
-                    i_max = i_max + 1
+                    i_date_change_cnt = i_date_change_cnt + 1
                     pvdate_Last_Restore_date = dbRecord(i_A, 0)
                 End If
 
@@ -143,10 +142,10 @@ Partial Public Class Form_report_Logbooks
                 Else
 
                 End If
-                str_ListBox_Data = Format(CDate(dbRecord(i_A, 0)), "yyyy")
+                str_year = Format(CDate(dbRecord(i_A, 0)), "yyyy")
                 ' Joins the date from column 0 and the hour and minute from column 3, with seconds
                 ' set to zero. The year goes in as a string and is converted implicitly.
-                pvdateTimer = New Date(str_ListBox_Data, CDate(dbRecord(i_A, 0)).Month, CDate(dbRecord(i_A, 0)).Day, Format(CDate(dbRecord(i_A, 3)), "HH"), Format(CDate(dbRecord(i_A, 3)), "mm"), 0)
+                pvdateTimer = New Date(str_year, CDate(dbRecord(i_A, 0)).Month, CDate(dbRecord(i_A, 0)).Day, Format(CDate(dbRecord(i_A, 3)), "HH"), Format(CDate(dbRecord(i_A, 3)), "mm"), 0)
 
                 '4. 출력정보 취합
                 If CInt(pbs_Total_T(0)) > dbRecord(i_A, 1) Then '상
@@ -158,20 +157,20 @@ Partial Public Class Form_report_Logbooks
                         ' The over list takes indexes 0 to 10, so it holds up to 11 entries shared
                         ' between readings below and above the target. pvs_Over_* need at least 11
                         ' slots.
-                        If i_B <= 10 Then
-                            pvs_Over_Date(i_B) = pvdateTimer.ToShortDateString
-                            pvs_Over_Time(i_B) = dbRecord(i_A, 3)
-                            pvs_Over_Value(i_B) = dbRecord(i_A, 1)
-                            i_B = i_B + 1
+                        If i_Over_cnt <= 10 Then
+                            pvs_Over_Date(i_Over_cnt) = pvdateTimer.ToShortDateString
+                            pvs_Over_Time(i_Over_cnt) = dbRecord(i_A, 3)
+                            pvs_Over_Value(i_Over_cnt) = dbRecord(i_A, 1)
+                            i_Over_cnt = i_Over_cnt + 1
                         End If
                     End If
                 ElseIf CInt(pbs_Total_T(1)) < dbRecord(i_A, 1) Then '하
                     pvi_Taget_R(1) = pvi_Taget_R(1) + 1
-                    If i_B <= 10 Then
-                        pvs_Over_Date(i_B) = pvdateTimer.ToShortDateString
-                        pvs_Over_Time(i_B) = dbRecord(i_A, 3)
-                        pvs_Over_Value(i_B) = dbRecord(i_A, 1)
-                        i_B = i_B + 1
+                    If i_Over_cnt <= 10 Then
+                        pvs_Over_Date(i_Over_cnt) = pvdateTimer.ToShortDateString
+                        pvs_Over_Time(i_Over_cnt) = dbRecord(i_A, 3)
+                        pvs_Over_Value(i_Over_cnt) = dbRecord(i_A, 1)
+                        i_Over_cnt = i_Over_cnt + 1
                     End If
                 Else
                     ' Index 2 counts readings inside the target range. Index 3 is not set here.
@@ -212,7 +211,7 @@ Partial Public Class Form_report_Logbooks
                 '마지막 측정의 회복측정을 찾자 ///////////////////////////////////
                 If pvdate_Last_Restore_date = dbRecord(i_A, 0) Then
                 Else
-                    i_max = i_max + 1
+                    i_date_change_cnt = i_date_change_cnt + 1
                     pvdate_Last_Restore_date = dbRecord(i_A, 0)
                 End If
 
@@ -224,8 +223,8 @@ Partial Public Class Form_report_Logbooks
                 Else
 
                 End If
-                str_ListBox_Data = Format(CDate(dbRecord(i_A, 0)), "yyyy")
-                pvdateTimer = New Date(str_ListBox_Data, CDate(dbRecord(i_A, 0)).Month, CDate(dbRecord(i_A, 0)).Day, Format(CDate(dbRecord(i_A, 3)), "HH"), Format(CDate(dbRecord(i_A, 3)), "mm"), 0)
+                str_year = Format(CDate(dbRecord(i_A, 0)), "yyyy")
+                pvdateTimer = New Date(str_year, CDate(dbRecord(i_A, 0)).Month, CDate(dbRecord(i_A, 0)).Day, Format(CDate(dbRecord(i_A, 3)), "HH"), Format(CDate(dbRecord(i_A, 3)), "mm"), 0)
 
                 '4. 출력정보 취합
                 If CInt(pbs_Total_T(0)) > dbRecord(i_A, 1) Then '상
@@ -234,20 +233,20 @@ Partial Public Class Form_report_Logbooks
                         '임계정보
                         '날짜, 시간, 값
                     Else
-                        If i_B <= 10 Then
-                            pvs_Over_Date(i_B) = pvdateTimer.ToShortDateString
-                            pvs_Over_Time(i_B) = dbRecord(i_A, 3)
-                            pvs_Over_Value(i_B) = dbRecord(i_A, 1)
-                            i_B = i_B + 1
+                        If i_Over_cnt <= 10 Then
+                            pvs_Over_Date(i_Over_cnt) = pvdateTimer.ToShortDateString
+                            pvs_Over_Time(i_Over_cnt) = dbRecord(i_A, 3)
+                            pvs_Over_Value(i_Over_cnt) = dbRecord(i_A, 1)
+                            i_Over_cnt = i_Over_cnt + 1
                         End If
                     End If
                 ElseIf CInt(pbs_Total_T(1)) < dbRecord(i_A, 1) Then '하
                     pvi_Taget_R(1) = pvi_Taget_R(1) + 1
-                    If i_B <= 10 Then
-                        pvs_Over_Date(i_B) = pvdateTimer.ToShortDateString
-                        pvs_Over_Time(i_B) = dbRecord(i_A, 3)
-                        pvs_Over_Value(i_B) = dbRecord(i_A, 1)
-                        i_B = i_B + 1
+                    If i_Over_cnt <= 10 Then
+                        pvs_Over_Date(i_Over_cnt) = pvdateTimer.ToShortDateString
+                        pvs_Over_Time(i_Over_cnt) = dbRecord(i_A, 3)
+                        pvs_Over_Value(i_Over_cnt) = dbRecord(i_A, 1)
+                        i_Over_cnt = i_Over_cnt + 1
                     End If
                 Else
                     pvi_Taget_R(2) = pvi_Taget_R(2) + 1
@@ -287,13 +286,13 @@ Partial Public Class Form_report_Logbooks
                 .Cells(1, 1).Text = If(i_cnt = 0, "", CStr(dbl_Max))
                 .Cells(2, 1).Text = If(i_cnt = 0, "", CStr(dbl_min))
                 ' Adds 1 because the first day was seeded, not counted.
-                .Cells(3, 1).Text = If(i_cnt = 0, 0, i_max + 1)
+                .Cells(3, 1).Text = If(i_cnt = 0, 0, i_date_change_cnt + 1)
                 .Cells(4, 1).Text = i_cnt
             Else
                 .Cells(0, 1).Text = If(i_cnt = 0, "", Format(dbl_Sum / i_cnt / 18, "0.00"))
                 .Cells(1, 1).Text = If(i_cnt = 0, "", Format(dbl_Max / 18, "0.00"))
                 .Cells(2, 1).Text = If(i_cnt = 0, "", Format(dbl_min / 18, "0.00"))
-                .Cells(3, 1).Text = If(i_cnt = 0, 0, i_max + 1)
+                .Cells(3, 1).Text = If(i_cnt = 0, 0, i_date_change_cnt + 1)
                 .Cells(4, 1).Text = i_cnt
             End If
 
@@ -311,13 +310,13 @@ Partial Public Class Form_report_Logbooks
 
             If userDataSet(4) = 0 Then
                 ' For example, 12 readings over 4 days give 3.00.
-                .Cells(0, 5).Text = Format(i_cnt / (i_max + 1), "0.00")
+                .Cells(0, 5).Text = Format(i_cnt / (i_date_change_cnt + 1), "0.00")
                 .Cells(1, 5).Text = userDataSet(12) & "~" & userDataSet(13)
                 .Cells(2, 5).Text = userDataSet(14) & "~" & userDataSet(15)
                 .Cells(3, 5).Text = userDataSet(16)
                 .Cells(4, 5).Text = ""
             Else
-                .Cells(0, 5).Text = Format(i_cnt / (i_max + 1), "0.00")
+                .Cells(0, 5).Text = Format(i_cnt / (i_date_change_cnt + 1), "0.00")
                 .Cells(1, 5).Text = Format(userDataSet(12) / 18, "0.00") & "~" & Format(userDataSet(13) / 18, "0.00")
                 .Cells(2, 5).Text = Format(userDataSet(14) / 18, "0.00") & "~" & Format(userDataSet(15) / 18, "0.00")
                 .Cells(3, 5).Text = Format(userDataSet(16) / 18, "0.00")

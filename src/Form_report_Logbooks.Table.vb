@@ -24,7 +24,7 @@ Partial Public Class Form_report_Logbooks
         Dim pvi_In_Target_range As Double = 0
         Dim pvi_reading_cnt As Double = 0
         Dim pvi_value As Integer
-        Dim s_S As String
+        Dim s_memo_path As String
         pvi_change_Spread = 1
         With FpSpread1.ActiveSheet
             .ColumnCount = 6
@@ -118,12 +118,10 @@ Partial Public Class Form_report_Logbooks
                     ' They are never range-checked.
                     If dbRecord(i, 1) = 601 Then
                         .Cells(.RowCount - 1, 2).Text = "HI"
-                        Dim cell_v_30 As New TextCellType
-                        .Cells(.RowCount - 1, 2).CellType = cell_v_30
+                        .Cells(.RowCount - 1, 2).CellType = New TextCellType
                     ElseIf dbRecord(i, 1) = 19 Then
                         .Cells(.RowCount - 1, 2).Text = "LO"
-                        Dim cell_v_19 As New TextCellType
-                        .Cells(.RowCount - 1, 2).CellType = cell_v_19
+                        .Cells(.RowCount - 1, 2).CellType = New TextCellType
                     Else
                         .Cells(.RowCount - 1, 2).Text = dbRecord(i, 1)
                     End If
@@ -252,10 +250,10 @@ next_step:
             For i = 0 To .RowCount - 6
                 Me.Update()
                 If userDataSet(4) = 0 Then
-                    s_S = pbs_StartPath & "\Data\" & userDataSet(3) & "_" & Format(CDate(.Cells(i, 0).Value), "yyyyMMdd") & Format(CDate(.Cells(i, 1).Value), "HHmm") & "_" & .Cells(i, 2).Text & ".dba"
-                    If File.Exists(s_S) Then
+                    s_memo_path = pbs_StartPath & "\Data\" & userDataSet(3) & "_" & Format(CDate(.Cells(i, 0).Value), "yyyyMMdd") & Format(CDate(.Cells(i, 1).Value), "HHmm") & "_" & .Cells(i, 2).Text & ".dba"
+                    If File.Exists(s_memo_path) Then
                         Try
-                            .Cells(i, 5).Text = My.Computer.FileSystem.ReadAllText(s_S, System.Text.Encoding.UTF8)
+                            .Cells(i, 5).Text = My.Computer.FileSystem.ReadAllText(s_memo_path, System.Text.Encoding.UTF8)
                         Catch ex As Exception
 
                         End Try
@@ -264,10 +262,10 @@ next_step:
                     ' Memo files are keyed by the mg/dL value, so a shown mmol/L value is
                     ' multiplied back by 18 and rounded. For example, 7.00 becomes 126. HI and LO
                     ' keep their text, as in mg/dL.
-                    s_S = pbs_StartPath & "\Data\" & userDataSet(3) & "_" & Format(CDate(.Cells(i, 0).Value), "yyyyMMdd") & Format(CDate(.Cells(i, 1).Value), "HHmm") & "_" & If(IsNumeric(.Cells(i, 2).Text), Format(.Cells(i, 2).Text * 18, "0"), .Cells(i, 2).Text) & ".dba"
-                    If File.Exists(s_S) Then
+                    s_memo_path = pbs_StartPath & "\Data\" & userDataSet(3) & "_" & Format(CDate(.Cells(i, 0).Value), "yyyyMMdd") & Format(CDate(.Cells(i, 1).Value), "HHmm") & "_" & If(IsNumeric(.Cells(i, 2).Text), Format(.Cells(i, 2).Text * 18, "0"), .Cells(i, 2).Text) & ".dba"
+                    If File.Exists(s_memo_path) Then
                         Try
-                            .Cells(i, 5).Text = My.Computer.FileSystem.ReadAllText(s_S, System.Text.Encoding.UTF8)
+                            .Cells(i, 5).Text = My.Computer.FileSystem.ReadAllText(s_memo_path, System.Text.Encoding.UTF8)
                         Catch ex As Exception
 
                         End Try

@@ -90,7 +90,7 @@ Partial Public Class Form_report_Logbooks
                         MySheet.Columns(5).Width = 1
                         MySheet.Columns(i_start).Resizable = False
                     Else
-                        MySheet.Columns(5).Width = CInt(FpSpread1.Width - 25) - (CInt((FpSpread1.Width - 25) / 8) * 5)
+                        MySheet.Columns(5).Width = FpSpread1.Width - 25 - (CInt((FpSpread1.Width - 25) / 8) * 5)
                         MySheet.Columns(i_start).Resizable = False
                     End If
             End Select
@@ -296,10 +296,10 @@ Partial Public Class Form_report_Logbooks
     End Sub
 
     Private Sub Lab_Report_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Report_bt.Click        'Report 버튼
-        Dim SwiSubForm_report_member As Form_Find_Member
+        Dim f_Find_Member As Form_Find_Member
 
-        SwiSubForm_report_member = New Form_Find_Member
-        If SwiSubForm_report_member.ShowDialog() = DialogResult.OK Then
+        f_Find_Member = New Form_Find_Member
+        If f_Find_Member.ShowDialog() = DialogResult.OK Then
             ' Re-applies the labels and the saved period for the member just chosen.
             Cnv_Eng_Korea()
         End If
