@@ -69,9 +69,9 @@ Partial Public Class Form_meals
 
             ' The upper date comes from the first stored record, with the time fixed at 12:14; the
             ' year is read from the first four characters of the string.
-            Dim level As New Date(CInt(dbRecord(0, 0).Substring(0, 4)), CDate(dbRecord(0, 0)).Month, CDate(dbRecord(0, 0)).Day, 12, 14, 0)
+            Dim upper_date As New Date(CInt(dbRecord(0, 0).Substring(0, 4)), CDate(dbRecord(0, 0)).Month, CDate(dbRecord(0, 0)).Day, 12, 14, 0)
 
-            DTP_Upper.Value = level
+            DTP_Upper.Value = upper_date
             ' The lower date is the upper date minus the chosen step, so index 1 goes back 14 days
             ' and index 4 goes back three months.
             DTP_Lower.Value = DateAdd(dival, ival, DTP_Upper.Value)
@@ -287,17 +287,17 @@ Partial Public Class Form_meals
         Dim rowData As Integer, colData As Integer
         ' All statistics arrays hold 11 slots (0 to 10) and data columns start at sheet column 2,
         ' so the sheet may have at most 13 columns or the loops below run past the arrays.
-        Dim valCount As Double() = New Double(10) {}
+        Dim valSum As Double() = New Double(10) {}
         Dim valCnt As Integer()
-        Dim MinVal As Double() = New Double(10) {}
-        Dim MaxVal As Double() = New Double(10) {}
+        Dim valMax As Double() = New Double(10) {}
+        Dim valMin As Double() = New Double(10) {}
         Dim tIn_R As Integer()
         valCnt = New Integer(10) {}
         tIn_R = New Integer(10) {}
 
         MySheet = FpSpread1.ActiveSheet()
         For colData = 0 To 10
-            MaxVal(colData) = 1000
+            valMin(colData) = 1000
         Next
 
         For rowData = 0 To MySheet.RowCount - 1
@@ -306,13 +306,13 @@ Partial Public Class Form_meals
                 ' Blank, HI and LO cells are skipped, so they count toward neither the sum, the
                 ' in-target count nor the number of readings.
                 If IsNumeric(MySheet.Cells(rowData, colData + 2).Text) Then
-                    valCount(colData) += MySheet.Cells(rowData, colData + 2).Value
+                    valSum(colData) += MySheet.Cells(rowData, colData + 2).Value
                     valCnt(colData) += 1
-                    If MinVal(colData) <= MySheet.Cells(rowData, colData + 2).Value Then
-                        MinVal(colData) = MySheet.Cells(rowData, colData + 2).Value
+                    If valMax(colData) <= MySheet.Cells(rowData, colData + 2).Value Then
+                        valMax(colData) = MySheet.Cells(rowData, colData + 2).Value
                     End If
-                    If MaxVal(colData) >= MySheet.Cells(rowData, colData + 2).Value Then
-                        MaxVal(colData) = MySheet.Cells(rowData, colData + 2).Value
+                    If valMin(colData) >= MySheet.Cells(rowData, colData + 2).Value Then
+                        valMin(colData) = MySheet.Cells(rowData, colData + 2).Value
                     End If
                     ' The target range is inclusive at both ends, from pbs_Total_T(0) to
                     ' pbs_Total_T(1).
@@ -375,9 +375,9 @@ Partial Public Class Form_meals
                     If valCnt(colData) <> 0 Then
                         ' Rounded to a whole number, e.g. readings 100, 101 and 103 give 304 / 3 =
                         ' 101.33, shown as "101".
-                        .Cells(.RowCount - 5, colData + 2).Text = Format(CDbl(valCount(colData) / valCnt(colData)), "0")
-                        .Cells(.RowCount - 4, colData + 2).Text = CStr(MinVal(colData))
-                        .Cells(.RowCount - 3, colData + 2).Text = CStr(MaxVal(colData))
+                        .Cells(.RowCount - 5, colData + 2).Text = Format(valSum(colData) / valCnt(colData), "0")
+                        .Cells(.RowCount - 4, colData + 2).Text = CStr(valMax(colData))
+                        .Cells(.RowCount - 3, colData + 2).Text = CStr(valMin(colData))
                     End If
                     .Cells(.RowCount - 2, colData + 2).Text = CStr(tIn_R(colData))
                     .Cells(.RowCount - 1, colData + 2).Text = CStr(valCnt(colData))

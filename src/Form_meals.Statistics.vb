@@ -103,24 +103,17 @@ Partial Public Class Form_meals
     End Function
     Sub Change_Report_View()
         Dim i As Integer
-        Dim s As Integer
-        Dim cnt_tess As Integer
-        Dim NUM As Integer
-        Dim X1 As Double
-        Dim X2 As Double
+        Dim dbl_Sum As Double
+        Dim dbl_Max As Double
         Dim cnt_ok_i As Integer
         Dim cnt_under_i As Integer
         Dim cnt_over_i As Integer
         Dim cnt_diff_dates_i As Integer
-        Dim Dates, maxDate As Date
-        Dim minDate As Double
-        Dim s_x As String
+        Dim Dates As Date
+        Dim dbl_min As Double
         Dim s_YYYY, s_yyyy2 As String
         Dim Dates2 As Date
         Dim taget_s_is As Integer
-        Dim taget_over_s As Integer
-        Dim ii1(4) As Integer
-        Dim bmi_w_filter As String
         ' The target range spans both meal targets: the lower bound is the smaller of the two lows
         ' (12, 14) and the upper bound is the larger of the two highs (13, 15). For example,
         ' 80~130 and 90~180 give 80~180.
@@ -136,9 +129,9 @@ Partial Public Class Form_meals
         End If
         Console.WriteLine("<<<Change_Report_View>>> " & pbs_Total_T(0) & " " & pbs_Total_T(1))
         Console.WriteLine("<<<Change_Report_View>>> " & pvdate_show_date(0) & " " & pvdate_show_date(1))
-        ' Start values for the running extremes. minDate starts above any expected reading and X2
-        ' starts at 0, so the first counted reading replaces both.
-        minDate = 1000
+        ' Start values for the running extremes. dbl_min starts above any expected reading and
+        ' dbl_Max starts at 0, so the first counted reading replaces both.
+        dbl_min = 1000
         pvdate_Last_Restore_date = Nothing
         cnt_ok_i = 0
         ' Seeds pvdate_Last_Restore_date with the date of the first in-period, non-excluded
@@ -179,8 +172,7 @@ Partial Public Class Form_meals
 
         ReDim pvi_Taget_R(0 To 3)
         For i = 0 To pbs_Last_data_cnt - 1
-            s_x = "2Change_Report_View: " & pbs_Last_data_cnt & " " & X2 & "<"
-            Console.WriteLine(s_x)
+            Console.WriteLine("2Change_Report_View: " & pbs_Last_data_cnt & " " & dbl_Max & "<")
             ' Both branches count the same readings the same way. This one only logs excluded and
             ' out-of-period records instead of skipping them with Continue For.
             If userDataSet(19) = 4000 Or userDataSet(19) = 513 Then
@@ -197,13 +189,13 @@ Partial Public Class Form_meals
                         Console.WriteLine("XXXX pvdate_show_date XXX " & CDate(dbRecord(i, 0)) & " " & _
                                          pvdate_show_date(0) & " ... " & pvdate_show_date(1))
                     Else
-                        X1 = X1 + dbRecord(i, 1)
+                        dbl_Sum = dbl_Sum + dbRecord(i, 1)
                         cnt_ok_i = cnt_ok_i + 1
-                        If X2 <= dbRecord(i, 1) Then
-                            X2 = dbRecord(i, 1)
+                        If dbl_Max <= dbRecord(i, 1) Then
+                            dbl_Max = dbRecord(i, 1)
                         End If
-                        If minDate >= dbRecord(i, 1) Then
-                            minDate = dbRecord(i, 1)
+                        If dbl_min >= dbRecord(i, 1) Then
+                            dbl_min = dbRecord(i, 1)
                         End If
                         ' A test day is counted only when the date differs from the previous
                         ' counted record. Records of one date must therefore be adjacent. For
@@ -274,13 +266,13 @@ Partial Public Class Form_meals
                     Continue For
                 End If
 
-                X1 = X1 + dbRecord(i, 1)
+                dbl_Sum = dbl_Sum + dbRecord(i, 1)
                 cnt_ok_i = cnt_ok_i + 1
-                If X2 <= dbRecord(i, 1) Then
-                    X2 = dbRecord(i, 1)
+                If dbl_Max <= dbRecord(i, 1) Then
+                    dbl_Max = dbRecord(i, 1)
                 End If
-                If minDate >= dbRecord(i, 1) Then
-                    minDate = dbRecord(i, 1)
+                If dbl_min >= dbRecord(i, 1) Then
+                    dbl_min = dbRecord(i, 1)
                 End If
                 If pvdate_Last_Restore_date = dbRecord(i, 0) Then
 
@@ -334,16 +326,16 @@ Partial Public Class Form_meals
         ' shows as 10.00.
         ' With no counted reading, average, max, min and the ratios below stay blank.
         If CDbl(userDataSet(4)) = 0 Then                         '<--- mg/dl
-            pvsheet.Cells(0, 1).Text = If(cnt_ok_i = 0, "", Format(X1 / cnt_ok_i, "0"))
-            pvsheet.Cells(1, 1).Text = If(cnt_ok_i = 0, "", CStr(X2))
-            pvsheet.Cells(2, 1).Text = If(cnt_ok_i = 0, "", CStr(minDate))
+            pvsheet.Cells(0, 1).Text = If(cnt_ok_i = 0, "", Format(dbl_Sum / cnt_ok_i, "0"))
+            pvsheet.Cells(1, 1).Text = If(cnt_ok_i = 0, "", CStr(dbl_Max))
+            pvsheet.Cells(2, 1).Text = If(cnt_ok_i = 0, "", CStr(dbl_min))
             ' Adds the first day, which the seed loop recorded without counting.
             pvsheet.Cells(3, 1).Text = If(cnt_ok_i = 0, 0, cnt_diff_dates_i + 1)
             pvsheet.Cells(4, 1).Text = cnt_ok_i
         Else                                                     '<--- mmol/l
-            pvsheet.Cells(0, 1).Text = If(cnt_ok_i = 0, "", Format(X1 / cnt_ok_i / 18, "0.00"))
-            pvsheet.Cells(1, 1).Text = If(cnt_ok_i = 0, "", Format(X2 / 18, "0.00"))
-            pvsheet.Cells(2, 1).Text = If(cnt_ok_i = 0, "", Format(minDate / 18, "0.00"))
+            pvsheet.Cells(0, 1).Text = If(cnt_ok_i = 0, "", Format(dbl_Sum / cnt_ok_i / 18, "0.00"))
+            pvsheet.Cells(1, 1).Text = If(cnt_ok_i = 0, "", Format(dbl_Max / 18, "0.00"))
+            pvsheet.Cells(2, 1).Text = If(cnt_ok_i = 0, "", Format(dbl_min / 18, "0.00"))
             pvsheet.Cells(3, 1).Text = If(cnt_ok_i = 0, 0, cnt_diff_dates_i + 1)
             pvsheet.Cells(4, 1).Text = cnt_ok_i
         End If
@@ -380,7 +372,7 @@ Partial Public Class Form_meals
 
         ' The deviation cell is the minimum as a percentage of the maximum. For example, 70 and
         ' 200 give 35. The ratio has no unit, so it is not converted.
-        pvsheet.Cells(0, 3).Text = If(cnt_ok_i = 0, "", Format(minDate / X2 * 100, "0"))
+        pvsheet.Cells(0, 3).Text = If(cnt_ok_i = 0, "", Format(dbl_min / dbl_Max * 100, "0"))
         ' For example, 45 of 60 readings within target gives 75.
         pvsheet.Cells(1, 3).Text = If(cnt_ok_i = 0, "", Format(taget_s_is / cnt_ok_i * 100, "0"))
         pvsheet.Cells(2, 3).Text = taget_s_is
@@ -410,16 +402,16 @@ Partial Public Class Form_meals
         Dim i As Integer
         Label1.Text = Form_main.GetStr("statistics")
 
-        Dim s_ As String = "Male"
+        Dim name_sex As String = "Male"
         ' userDataSet(1) = 0 is shown as male and any other value as female.
         If userDataSet(1) = 0 Then
-            s_ = Form_main.GetStr("male")
+            name_sex = Form_main.GetStr("male")
         Else
-            s_ = Form_main.GetStr("female")
+            name_sex = Form_main.GetStr("female")
         End If
         ' If building the name fails, the previous name text stays.
         Try
-            Lab_Name.Text = "(" & userDataSet(0) & "_" & s_ & ") " & userDataSet(2)
+            Lab_Name.Text = "(" & userDataSet(0) & "_" & name_sex & ") " & userDataSet(2)
         Catch ex As Exception
 
         End Try

@@ -25,12 +25,12 @@ Partial Public Class Form_meals
         Dim ps_pat_input_3(3000, 1000) As String
         ' Holds the number of sheet rows for each day slot, as text, filled by the first print
         ' pass.
-        Dim ps_Last_input_time(3000) As String
+        Dim ps_day_row_count(3000) As String
         ' Capacities of these four arrays are day slots 0 to 3000, meal slots 0 to 10 and 201
         ' readings (0 to 200) per slot per day. A reading beyond the slot or reading bound throws
         ' inside the inner Try of the cascade and is left out without any message.
+        Dim ps_pat_pat_time(3000, 10, 200) As String
         Dim ps_pat_pat_event(3000, 10, 200) As String
-        Dim ps_pat_pat_input(3000, 10, 200) As String
         Dim ps_pat_pat_input_id(3000, 10, 200) As String
         Dim ps_pat_pat_Value(3000, 10, 200) As String
         Dim ps_meal_event(3000, 10, 200) As String
@@ -48,7 +48,7 @@ Partial Public Class Form_meals
             For i = 0 To 19 Step 1
                 ' Console trace of the settings. It needs userDataSet to hold at least 20 entries,
                 ' because index 19 is also the model value read below.
-                Console.WriteLine("pbs_Datas(" & CStr(i) & ") ******************** " & userDataSet(i))
+                Console.WriteLine("pbs_Datas(" & i & ") ******************** " & userDataSet(i))
             Next
             Console.WriteLine("pbs_Datas(17) ******************** " & userDataSet(19))
             ' Seeds pvdate_Last_Restore_date with the date of the first in-range record that the
@@ -183,8 +183,8 @@ Partial Public Class Form_meals
                                             ' date part, meaning time-of-day values, for the test
                                             ' to act on the time alone.
                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                 ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                 ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                 ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
@@ -199,8 +199,8 @@ Partial Public Class Form_meals
                                                 ' and is exclusive. A 07:00 boundary gives an end of
                                                 ' 09:30, and a reading at 09:29 still belongs here.
                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
@@ -212,32 +212,32 @@ Partial Public Class Form_meals
                                                     ' empty and the reading moves on to the slot 3 test.
                                                     ' The same holds for each later boundary.
                                                     If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 2) += 1
                                                     Else
                                                         If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 3) += 1
                                                         Else
                                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 4) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
@@ -246,8 +246,8 @@ Partial Public Class Form_meals
                                                                     ' Catch-all for readings at or after T2 + 150
                                                                     ' minutes. With three boundaries, no in-range
                                                                     ' reading is discarded for being late in the day.
-                                                                    ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
@@ -282,55 +282,55 @@ Partial Public Class Form_meals
                                             ' slot's counters are all unset, so its first reading
                                             ' in each slot goes to index 0.
                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                 ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                 ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                 ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
                                                 pa_meal_counter(pvi_z, 0) += 1
                                             Else
                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
                                                     pa_meal_counter(pvi_z, 1) += 1
                                                 Else
                                                     If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 2) += 1
                                                     Else
                                                         If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 3) += 1
                                                         Else
                                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 4) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
                                                                     pa_meal_counter(pvi_z, 5) += 1
                                                                 Else
-                                                                    ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
@@ -362,48 +362,48 @@ Partial Public Class Form_meals
                                         ps_pat_input_2(pvi_z, pa_Last_index) = dbRecord(i, 1)
                                         Try
                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                 ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                 ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                 ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
                                                 pa_meal_counter(pvi_z, 0) += 1
                                             Else
                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
                                                     pa_meal_counter(pvi_z, 1) += 1
                                                 Else
                                                     If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 2) += 1
                                                     Else
                                                         If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 3) += 1
                                                         Else
                                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 4) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
@@ -416,23 +416,23 @@ Partial Public Class Form_meals
                                                                     ' everything later. pvdate_T_str_Time must hold at
                                                                     ' least four entries here.
                                                                     If dbRecord(i, 3) < CDate(pvdate_T_str_Time(3)) Then
-                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
                                                                         pa_meal_counter(pvi_z, 6) += 1
                                                                     Else
                                                                         If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(3))) Then
-                                                                            ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
-                                                                            ps_pat_pat_input(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
+                                                                            ps_pat_pat_time(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
+                                                                            ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
                                                                             ps_pat_pat_input_id(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_Input_event
                                                                             ps_pat_pat_Value(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 1)
                                                                             ps_meal_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 2)
                                                                             pa_meal_counter(pvi_z, 7) += 1
                                                                         Else
-                                                                            ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
-                                                                            ps_pat_pat_input(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
+                                                                            ps_pat_pat_time(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
+                                                                            ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
                                                                             ps_pat_pat_input_id(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_Input_event
                                                                             ps_pat_pat_Value(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 1)
                                                                             ps_meal_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 2)
@@ -461,71 +461,71 @@ Partial Public Class Form_meals
                                         pvdate_Last_Restore_date = CDate(dbRecord(i, 0))
                                         Try
                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                 ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                 ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                 ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
                                                 pa_meal_counter(pvi_z, 0) += 1
                                             Else
                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
                                                     pa_meal_counter(pvi_z, 1) += 1
                                                 Else
                                                     If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 2) += 1
                                                     Else
                                                         If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 3) += 1
                                                         Else
                                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 4) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
                                                                     pa_meal_counter(pvi_z, 5) += 1
                                                                 Else
                                                                     If dbRecord(i, 3) < CDate(pvdate_T_str_Time(3)) Then
-                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
                                                                         pa_meal_counter(pvi_z, 6) += 1
                                                                     Else
                                                                         If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(3))) Then
-                                                                            ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
-                                                                            ps_pat_pat_input(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
+                                                                            ps_pat_pat_time(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
+                                                                            ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
                                                                             ps_pat_pat_input_id(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_Input_event
                                                                             ps_pat_pat_Value(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 1)
                                                                             ps_meal_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 2)
                                                                             pa_meal_counter(pvi_z, 7) += 1
                                                                         Else
-                                                                            ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
-                                                                            ps_pat_pat_input(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
+                                                                            ps_pat_pat_time(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
+                                                                            ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
                                                                             ps_pat_pat_input_id(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_Input_event
                                                                             ps_pat_pat_Value(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 1)
                                                                             ps_meal_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 2)
@@ -560,64 +560,64 @@ Partial Public Class Form_meals
                                         ps_pat_input_2(pvi_z, pa_Last_index) = dbRecord(i, 1)
                                         Try
                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                 ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                 ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                 ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
                                                 pa_meal_counter(pvi_z, 0) += 1
                                             Else
                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
                                                     pa_meal_counter(pvi_z, 1) += 1
                                                 Else
                                                     If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 2) += 1
                                                     Else
                                                         If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 3) += 1
                                                         Else
                                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 4) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
                                                                     pa_meal_counter(pvi_z, 5) += 1
                                                                 Else
                                                                     If dbRecord(i, 3) < CDate(pvdate_T_str_Time(3)) Then
-                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
                                                                         pa_meal_counter(pvi_z, 6) += 1
                                                                     Else
                                                                         If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(3))) Then
-                                                                            ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
-                                                                            ps_pat_pat_input(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
+                                                                            ps_pat_pat_time(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
+                                                                            ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
                                                                             ps_pat_pat_input_id(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_Input_event
                                                                             ps_pat_pat_Value(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 1)
                                                                             ps_meal_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 2)
@@ -629,23 +629,23 @@ Partial Public Class Form_meals
                                                                             ' the arrays allow, so no further boundary fits
                                                                             ' without resizing them.
                                                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(4)) Then
-                                                                                ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
-                                                                                ps_pat_pat_input(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
+                                                                                ps_pat_pat_time(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
+                                                                                ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
                                                                                 ps_pat_pat_input_id(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_Input_event
                                                                                 ps_pat_pat_Value(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 1)
                                                                                 ps_meal_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 2)
                                                                                 pa_meal_counter(pvi_z, 8) += 1
                                                                             Else
                                                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(4))) Then
-                                                                                    ps_pat_pat_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 3)
-                                                                                    ps_pat_pat_input(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_meal_event
+                                                                                    ps_pat_pat_time(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 3)
+                                                                                    ps_pat_pat_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_meal_event
                                                                                     ps_pat_pat_input_id(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_Input_event
                                                                                     ps_pat_pat_Value(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 1)
                                                                                     ps_meal_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 2)
                                                                                     pa_meal_counter(pvi_z, 9) += 1
                                                                                 Else
-                                                                                    ps_pat_pat_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 3)
-                                                                                    ps_pat_pat_input(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_meal_event
+                                                                                    ps_pat_pat_time(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 3)
+                                                                                    ps_pat_pat_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_meal_event
                                                                                     ps_pat_pat_input_id(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_Input_event
                                                                                     ps_pat_pat_Value(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 1)
                                                                                     ps_meal_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 2)
@@ -676,87 +676,87 @@ Partial Public Class Form_meals
                                         pvdate_Last_Restore_date = CDate(dbRecord(i, 0))
                                         Try
                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                 ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                 ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                 ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
                                                 pa_meal_counter(pvi_z, 0) += 1
                                             Else
                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
                                                     pa_meal_counter(pvi_z, 1) += 1
                                                 Else
                                                     If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 2) += 1
                                                     Else
                                                         If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 3) += 1
                                                         Else
                                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 4) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
                                                                     pa_meal_counter(pvi_z, 5) += 1
                                                                 Else
                                                                     If dbRecord(i, 3) < CDate(pvdate_T_str_Time(3)) Then
-                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
                                                                         pa_meal_counter(pvi_z, 6) += 1
                                                                     Else
                                                                         If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(3))) Then
-                                                                            ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
-                                                                            ps_pat_pat_input(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
+                                                                            ps_pat_pat_time(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
+                                                                            ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
                                                                             ps_pat_pat_input_id(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_Input_event
                                                                             ps_pat_pat_Value(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 1)
                                                                             ps_meal_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 2)
                                                                             pa_meal_counter(pvi_z, 7) += 1
                                                                         Else
                                                                             If dbRecord(i, 3) < CDate(pvdate_T_str_Time(4)) Then
-                                                                                ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
-                                                                                ps_pat_pat_input(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
+                                                                                ps_pat_pat_time(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
+                                                                                ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
                                                                                 ps_pat_pat_input_id(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_Input_event
                                                                                 ps_pat_pat_Value(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 1)
                                                                                 ps_meal_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 2)
                                                                                 pa_meal_counter(pvi_z, 8) += 1
                                                                             Else
                                                                                 If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(4))) Then
-                                                                                    ps_pat_pat_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 3)
-                                                                                    ps_pat_pat_input(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_meal_event
+                                                                                    ps_pat_pat_time(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 3)
+                                                                                    ps_pat_pat_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_meal_event
                                                                                     ps_pat_pat_input_id(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_Input_event
                                                                                     ps_pat_pat_Value(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 1)
                                                                                     ps_meal_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 2)
                                                                                     pa_meal_counter(pvi_z, 9) += 1
                                                                                 Else
-                                                                                    ps_pat_pat_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 3)
-                                                                                    ps_pat_pat_input(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_meal_event
+                                                                                    ps_pat_pat_time(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 3)
+                                                                                    ps_pat_pat_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_meal_event
                                                                                     ps_pat_pat_input_id(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_Input_event
                                                                                     ps_pat_pat_Value(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 1)
                                                                                     ps_meal_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 2)
@@ -819,55 +819,55 @@ Partial Public Class Form_meals
                                             ps_pat_input_2(pvi_z, pa_Last_index) = dbRecord(i, 1)
                                             Try
                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
                                                     pa_meal_counter(pvi_z, 0) += 1
                                                 Else
                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 1) += 1
                                                     Else
                                                         If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 2) += 1
                                                         Else
                                                             If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 3) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                     pa_meal_counter(pvi_z, 4) += 1
                                                                 Else
                                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
                                                                         pa_meal_counter(pvi_z, 5) += 1
                                                                     Else
-                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
@@ -893,55 +893,55 @@ Partial Public Class Form_meals
                                             pvdate_Last_Restore_date = CDate(dbRecord(i, 0))
                                             Try
                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
                                                     pa_meal_counter(pvi_z, 0) += 1
                                                 Else
                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 1) += 1
                                                     Else
                                                         If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 2) += 1
                                                         Else
                                                             If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 3) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                     pa_meal_counter(pvi_z, 4) += 1
                                                                 Else
                                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
                                                                         pa_meal_counter(pvi_z, 5) += 1
                                                                     Else
-                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
@@ -969,71 +969,71 @@ Partial Public Class Form_meals
                                             ps_pat_input_2(pvi_z, pa_Last_index) = dbRecord(i, 1)
                                             Try
                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
                                                     pa_meal_counter(pvi_z, 0) += 1
                                                 Else
                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 1) += 1
                                                     Else
                                                         If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 2) += 1
                                                         Else
                                                             If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 3) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                     pa_meal_counter(pvi_z, 4) += 1
                                                                 Else
                                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
                                                                         pa_meal_counter(pvi_z, 5) += 1
                                                                     Else
                                                                         If dbRecord(i, 3) < CDate(pvdate_T_str_Time(3)) Then
-                                                                            ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                            ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                            ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                            ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                             ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                             ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                             ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
                                                                             pa_meal_counter(pvi_z, 6) += 1
                                                                         Else
                                                                             If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(3))) Then
-                                                                                ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
-                                                                                ps_pat_pat_input(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
+                                                                                ps_pat_pat_time(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
+                                                                                ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
                                                                                 ps_pat_pat_input_id(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_Input_event
                                                                                 ps_pat_pat_Value(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 1)
                                                                                 ps_meal_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 2)
                                                                                 pa_meal_counter(pvi_z, 7) += 1
                                                                             Else
-                                                                                ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
-                                                                                ps_pat_pat_input(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
+                                                                                ps_pat_pat_time(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
+                                                                                ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
                                                                                 ps_pat_pat_input_id(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_Input_event
                                                                                 ps_pat_pat_Value(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 1)
                                                                                 ps_meal_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 2)
@@ -1062,71 +1062,71 @@ Partial Public Class Form_meals
                                             pvdate_Last_Restore_date = CDate(dbRecord(i, 0))
                                             Try
                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
                                                     pa_meal_counter(pvi_z, 0) += 1
                                                 Else
                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 1) += 1
                                                     Else
                                                         If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 2) += 1
                                                         Else
                                                             If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 3) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                     pa_meal_counter(pvi_z, 4) += 1
                                                                 Else
                                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
                                                                         pa_meal_counter(pvi_z, 5) += 1
                                                                     Else
                                                                         If dbRecord(i, 3) < CDate(pvdate_T_str_Time(3)) Then
-                                                                            ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                            ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                            ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                            ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                             ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                             ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                             ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
                                                                             pa_meal_counter(pvi_z, 6) += 1
                                                                         Else
                                                                             If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(3))) Then
-                                                                                ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
-                                                                                ps_pat_pat_input(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
+                                                                                ps_pat_pat_time(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
+                                                                                ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
                                                                                 ps_pat_pat_input_id(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_Input_event
                                                                                 ps_pat_pat_Value(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 1)
                                                                                 ps_meal_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 2)
                                                                                 pa_meal_counter(pvi_z, 7) += 1
                                                                             Else
-                                                                                ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
-                                                                                ps_pat_pat_input(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
+                                                                                ps_pat_pat_time(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
+                                                                                ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
                                                                                 ps_pat_pat_input_id(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_Input_event
                                                                                 ps_pat_pat_Value(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 1)
                                                                                 ps_meal_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 2)
@@ -1157,87 +1157,87 @@ Partial Public Class Form_meals
                                             ps_pat_input_2(pvi_z, pa_Last_index) = dbRecord(i, 1)
                                             Try
                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
                                                     pa_meal_counter(pvi_z, 0) += 1
                                                 Else
                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 1) += 1
                                                     Else
                                                         If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 2) += 1
                                                         Else
                                                             If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 3) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                     pa_meal_counter(pvi_z, 4) += 1
                                                                 Else
                                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
                                                                         pa_meal_counter(pvi_z, 5) += 1
                                                                     Else
                                                                         If dbRecord(i, 3) < CDate(pvdate_T_str_Time(3)) Then
-                                                                            ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                            ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                            ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                            ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                             ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                             ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                             ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
                                                                             pa_meal_counter(pvi_z, 6) += 1
                                                                         Else
                                                                             If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(3))) Then
-                                                                                ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
-                                                                                ps_pat_pat_input(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
+                                                                                ps_pat_pat_time(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
+                                                                                ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
                                                                                 ps_pat_pat_input_id(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_Input_event
                                                                                 ps_pat_pat_Value(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 1)
                                                                                 ps_meal_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 2)
                                                                                 pa_meal_counter(pvi_z, 7) += 1
                                                                             Else
                                                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(4)) Then
-                                                                                    ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
-                                                                                    ps_pat_pat_input(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
+                                                                                    ps_pat_pat_time(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
+                                                                                    ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
                                                                                     ps_pat_pat_input_id(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_Input_event
                                                                                     ps_pat_pat_Value(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 1)
                                                                                     ps_meal_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 2)
                                                                                     pa_meal_counter(pvi_z, 8) += 1
                                                                                 Else
                                                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(4))) Then
-                                                                                        ps_pat_pat_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 3)
-                                                                                        ps_pat_pat_input(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_meal_event
+                                                                                        ps_pat_pat_time(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 3)
+                                                                                        ps_pat_pat_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_meal_event
                                                                                         ps_pat_pat_input_id(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_Input_event
                                                                                         ps_pat_pat_Value(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 1)
                                                                                         ps_meal_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 2)
                                                                                         pa_meal_counter(pvi_z, 9) += 1
                                                                                     Else
-                                                                                        ps_pat_pat_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 3)
-                                                                                        ps_pat_pat_input(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_meal_event
+                                                                                        ps_pat_pat_time(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 3)
+                                                                                        ps_pat_pat_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_meal_event
                                                                                         ps_pat_pat_input_id(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_Input_event
                                                                                         ps_pat_pat_Value(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 1)
                                                                                         ps_meal_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 2)
@@ -1268,87 +1268,87 @@ Partial Public Class Form_meals
                                             pvdate_Last_Restore_date = CDate(dbRecord(i, 0))
                                             Try
                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(0)) Then
-                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
-                                                    ps_pat_pat_input(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
+                                                    ps_pat_pat_time(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 3)
+                                                    ps_pat_pat_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_meal_event
                                                     ps_pat_pat_input_id(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = pvs_Input_event
                                                     ps_pat_pat_Value(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 1)
                                                     ps_meal_event(pvi_z, 0, pa_meal_counter(pvi_z, 0)) = dbRecord(i, 2)
                                                     pa_meal_counter(pvi_z, 0) += 1
                                                 Else
                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(0))) Then
-                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
-                                                        ps_pat_pat_input(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
+                                                        ps_pat_pat_time(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 3)
+                                                        ps_pat_pat_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_meal_event
                                                         ps_pat_pat_input_id(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = pvs_Input_event
                                                         ps_pat_pat_Value(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 1)
                                                         ps_meal_event(pvi_z, 1, pa_meal_counter(pvi_z, 1)) = dbRecord(i, 2)
                                                         pa_meal_counter(pvi_z, 1) += 1
                                                     Else
                                                         If dbRecord(i, 3) < CDate(pvdate_T_str_Time(1)) Then
-                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
-                                                            ps_pat_pat_input(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
+                                                            ps_pat_pat_time(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 3)
+                                                            ps_pat_pat_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_meal_event
                                                             ps_pat_pat_input_id(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = pvs_Input_event
                                                             ps_pat_pat_Value(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 1)
                                                             ps_meal_event(pvi_z, 2, pa_meal_counter(pvi_z, 2)) = dbRecord(i, 2)
                                                             pa_meal_counter(pvi_z, 2) += 1
                                                         Else
                                                             If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(1))) Then
-                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
-                                                                ps_pat_pat_input(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
+                                                                ps_pat_pat_time(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 3)
+                                                                ps_pat_pat_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_meal_event
                                                                 ps_pat_pat_input_id(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = pvs_Input_event
                                                                 ps_pat_pat_Value(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 1)
                                                                 ps_meal_event(pvi_z, 3, pa_meal_counter(pvi_z, 3)) = dbRecord(i, 2)
                                                                 pa_meal_counter(pvi_z, 3) += 1
                                                             Else
                                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(2)) Then
-                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
-                                                                    ps_pat_pat_input(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
+                                                                    ps_pat_pat_time(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 3)
+                                                                    ps_pat_pat_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_meal_event
                                                                     ps_pat_pat_input_id(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = pvs_Input_event
                                                                     ps_pat_pat_Value(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 1)
                                                                     ps_meal_event(pvi_z, 4, pa_meal_counter(pvi_z, 4)) = dbRecord(i, 2)
                                                                     pa_meal_counter(pvi_z, 4) += 1
                                                                 Else
                                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(2))) Then
-                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
-                                                                        ps_pat_pat_input(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
+                                                                        ps_pat_pat_time(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 3)
+                                                                        ps_pat_pat_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_meal_event
                                                                         ps_pat_pat_input_id(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = pvs_Input_event
                                                                         ps_pat_pat_Value(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 1)
                                                                         ps_meal_event(pvi_z, 5, pa_meal_counter(pvi_z, 5)) = dbRecord(i, 2)
                                                                         pa_meal_counter(pvi_z, 5) += 1
                                                                     Else
                                                                         If dbRecord(i, 3) < CDate(pvdate_T_str_Time(3)) Then
-                                                                            ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
-                                                                            ps_pat_pat_input(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
+                                                                            ps_pat_pat_time(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 3)
+                                                                            ps_pat_pat_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_meal_event
                                                                             ps_pat_pat_input_id(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = pvs_Input_event
                                                                             ps_pat_pat_Value(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 1)
                                                                             ps_meal_event(pvi_z, 6, pa_meal_counter(pvi_z, 6)) = dbRecord(i, 2)
                                                                             pa_meal_counter(pvi_z, 6) += 1
                                                                         Else
                                                                             If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(3))) Then
-                                                                                ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
-                                                                                ps_pat_pat_input(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
+                                                                                ps_pat_pat_time(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 3)
+                                                                                ps_pat_pat_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_meal_event
                                                                                 ps_pat_pat_input_id(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = pvs_Input_event
                                                                                 ps_pat_pat_Value(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 1)
                                                                                 ps_meal_event(pvi_z, 7, pa_meal_counter(pvi_z, 7)) = dbRecord(i, 2)
                                                                                 pa_meal_counter(pvi_z, 7) += 1
                                                                             Else
                                                                                 If dbRecord(i, 3) < CDate(pvdate_T_str_Time(4)) Then
-                                                                                    ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
-                                                                                    ps_pat_pat_input(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
+                                                                                    ps_pat_pat_time(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 3)
+                                                                                    ps_pat_pat_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_meal_event
                                                                                     ps_pat_pat_input_id(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = pvs_Input_event
                                                                                     ps_pat_pat_Value(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 1)
                                                                                     ps_meal_event(pvi_z, 8, pa_meal_counter(pvi_z, 8)) = dbRecord(i, 2)
                                                                                     pa_meal_counter(pvi_z, 8) += 1
                                                                                 Else
                                                                                     If dbRecord(i, 3) < DateAdd(DateInterval.Minute, 150, CDate(pvdate_T_str_Time(4))) Then
-                                                                                        ps_pat_pat_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 3)
-                                                                                        ps_pat_pat_input(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_meal_event
+                                                                                        ps_pat_pat_time(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 3)
+                                                                                        ps_pat_pat_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_meal_event
                                                                                         ps_pat_pat_input_id(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = pvs_Input_event
                                                                                         ps_pat_pat_Value(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 1)
                                                                                         ps_meal_event(pvi_z, 9, pa_meal_counter(pvi_z, 9)) = dbRecord(i, 2)
                                                                                         pa_meal_counter(pvi_z, 9) += 1
                                                                                     Else
-                                                                                        ps_pat_pat_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 3)
-                                                                                        ps_pat_pat_input(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_meal_event
+                                                                                        ps_pat_pat_time(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 3)
+                                                                                        ps_pat_pat_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_meal_event
                                                                                         ps_pat_pat_input_id(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = pvs_Input_event
                                                                                         ps_pat_pat_Value(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 1)
                                                                                         ps_meal_event(pvi_z, 10, pa_meal_counter(pvi_z, 10)) = dbRecord(i, 2)
@@ -1393,23 +1393,23 @@ Partial Public Class Form_meals
                                 Exit For
                             End If
                             ' The running value starts from slot 0's counter.
-                            ps_Last_input_time(i) = pa_meal_counter(i, 0)
+                            ps_day_row_count(i) = pa_meal_counter(i, 0)
                             ' Running comparison over this day's slot counters; the kept value
                             ' becomes the day's row count. A comparison that throws is skipped and
                             ' leaves the running value unchanged.
                             For k = 0 To 8 Step 1
                                 Try
-                                    If pa_meal_counter(i, k) >= ps_Last_input_time(i) Then
-                                        ps_Last_input_time(i) = pa_meal_counter(i, k)
+                                    If pa_meal_counter(i, k) >= ps_day_row_count(i) Then
+                                        ps_day_row_count(i) = pa_meal_counter(i, k)
                                     End If
                                 Catch ex As Exception
                                 End Try
                             Next
                             ' Each day takes as many sheet rows as the count found for it in
-                            ' ps_Last_input_time, one row per reading index c. Several readings in
+                            ' ps_day_row_count, one row per reading index c. Several readings in
                             ' one slot therefore stack downward, while readings of different slots
                             ' with the same index share a row.
-                            .RowCount += ps_Last_input_time(i)
+                            .RowCount += ps_day_row_count(i)
                         Next
                         ' k was the slot loop counter in the pass above. It is reset here and
                         ' becomes the running sheet row, increasing across all days so that each
@@ -1422,7 +1422,7 @@ Partial Public Class Form_meals
                             End If
                             ' c is the reading index within each slot. Row k shows the c-th
                             ' reading of every slot of day i side by side.
-                            For c = 0 To ps_Last_input_time(i) - 1 Step 1
+                            For c = 0 To ps_day_row_count(i) - 1 Step 1
                                 ' ps_date holds the date as text in the current culture's format,
                                 ' and CDate parses it back with that same culture to get the
                                 ' abbreviated day name. The day name and date repeat on every row
@@ -1442,12 +1442,10 @@ Partial Public Class Form_meals
                                         .Cells(k, j + 2).Text = "HI"
                                         ' A text cell type lets the cell hold the letters even
                                         ' when its column's own cell type is numeric.
-                                        Dim textCellType901 As New FarPoint.Win.Spread.CellType.TextCellType
-                                        .Cells(k, j + 2).CellType = textCellType901
+                                        .Cells(k, j + 2).CellType = New FarPoint.Win.Spread.CellType.TextCellType
                                     ElseIf ps_pat_pat_Value(i, j, c) = 19 Then
                                         .Cells(k, j + 2).Text = "LO"
-                                        Dim textCellType902 As New FarPoint.Win.Spread.CellType.TextCellType
-                                        .Cells(k, j + 2).CellType = textCellType902
+                                        .Cells(k, j + 2).CellType = New FarPoint.Win.Spread.CellType.TextCellType
                                     Else
                                         ' Any other value is written as it stands, including an
                                         ' unset slot, which leaves the cell blank.
@@ -1459,8 +1457,8 @@ Partial Public Class Form_meals
                                         ' to an empty string in VB, so empty cells get no note.
                                         ' CDate on the stored time throws for unparsable text and
                                         ' ends the build through the outer Catch.
-                                        .Cells(k, j + 2).Note = Form_main.GetStr("time") & " : " & Format(CDate(ps_pat_pat_event(i, j, c)), "HH:mm") & vbNewLine & _
-                                            Form_main.GetStr("_event") & " : " & ps_pat_pat_input(i, j, c) & vbNewLine & _
+                                        .Cells(k, j + 2).Note = Form_main.GetStr("time") & " : " & Format(CDate(ps_pat_pat_time(i, j, c)), "HH:mm") & vbNewLine & _
+                                            Form_main.GetStr("_event") & " : " & ps_pat_pat_event(i, j, c) & vbNewLine & _
                                             Form_main.GetStr("input") & " : " & ps_pat_pat_input_id(i, j, c)
                                     End If
                                     ' The indicator size and color are set on every slot cell,
@@ -1506,16 +1504,16 @@ Partial Public Class Form_meals
                             End If
                             ' Row counting for four boundaries covers slots 0 to 8, the slots this
                             ' case fills.
-                            ps_Last_input_time(i) = pa_meal_counter(i, 0)
+                            ps_day_row_count(i) = pa_meal_counter(i, 0)
                             For k = 0 To 8 Step 1
                                 Try
-                                    If pa_meal_counter(i, k) >= ps_Last_input_time(i) Then
-                                        ps_Last_input_time(i) = pa_meal_counter(i, k)
+                                    If pa_meal_counter(i, k) >= ps_day_row_count(i) Then
+                                        ps_day_row_count(i) = pa_meal_counter(i, k)
                                     End If
                                 Catch ex As Exception
                                 End Try
                             Next
-                            .RowCount += ps_Last_input_time(i)
+                            .RowCount += ps_day_row_count(i)
                         Next
                         ' k changes from slot counter to sheet row counter, as in the
                         ' three-boundary case.
@@ -1525,7 +1523,7 @@ Partial Public Class Form_meals
                             If ps_date(i) = "" Then
                                 Exit For
                             End If
-                            For c = 0 To ps_Last_input_time(i) - 1 Step 1
+                            For c = 0 To ps_day_row_count(i) - 1 Step 1
                                 .Cells(k, 0).Text = Format(CDate(ps_date(i)), "ddd")
                                 .Cells(k, 1).Text = ps_date(i)
 
@@ -1534,18 +1532,16 @@ Partial Public Class Form_meals
                                 For j = 0 To 8 Step 1
                                     If ps_pat_pat_Value(i, j, c) = 601 Then
                                         .Cells(k, j + 2).Text = "HI"
-                                        Dim textCellType901 As New FarPoint.Win.Spread.CellType.TextCellType
-                                        .Cells(k, j + 2).CellType = textCellType901
+                                        .Cells(k, j + 2).CellType = New FarPoint.Win.Spread.CellType.TextCellType
                                     ElseIf ps_pat_pat_Value(i, j, c) = 19 Then
                                         .Cells(k, j + 2).Text = "LO"
-                                        Dim textCellType902 As New FarPoint.Win.Spread.CellType.TextCellType
-                                        .Cells(k, j + 2).CellType = textCellType902
+                                        .Cells(k, j + 2).CellType = New FarPoint.Win.Spread.CellType.TextCellType
                                     Else
                                         .Cells(k, j + 2).Text = ps_pat_pat_Value(i, j, c)
                                     End If
                                     If ps_pat_pat_Value(i, j, c) <> "" Then
-                                        .Cells(k, j + 2).Note = Form_main.GetStr("time") & " : " & Format(CDate(ps_pat_pat_event(i, j, c)), "HH:mm") & vbNewLine & _
-                                            Form_main.GetStr("_event") & " : " & ps_pat_pat_input(i, j, c) & vbNewLine & _
+                                        .Cells(k, j + 2).Note = Form_main.GetStr("time") & " : " & Format(CDate(ps_pat_pat_time(i, j, c)), "HH:mm") & vbNewLine & _
+                                            Form_main.GetStr("_event") & " : " & ps_pat_pat_event(i, j, c) & vbNewLine & _
                                             Form_main.GetStr("input") & " : " & ps_pat_pat_input_id(i, j, c)
                                     End If
 
@@ -1579,16 +1575,16 @@ Partial Public Class Form_meals
                                 Exit For
                             End If
                             ' Row counting for five boundaries covers all eleven slots, 0 to 10.
-                            ps_Last_input_time(i) = pa_meal_counter(i, 0)
+                            ps_day_row_count(i) = pa_meal_counter(i, 0)
                             For k = 0 To 10 Step 1
                                 Try
-                                    If pa_meal_counter(i, k) >= ps_Last_input_time(i) Then
-                                        ps_Last_input_time(i) = pa_meal_counter(i, k)
+                                    If pa_meal_counter(i, k) >= ps_day_row_count(i) Then
+                                        ps_day_row_count(i) = pa_meal_counter(i, k)
                                     End If
                                 Catch ex As Exception
                                 End Try
                             Next
-                            .RowCount += ps_Last_input_time(i)
+                            .RowCount += ps_day_row_count(i)
                         Next
                         ' k changes from slot counter to sheet row counter, as in the
                         ' three-boundary case.
@@ -1598,7 +1594,7 @@ Partial Public Class Form_meals
                             If ps_date(i) = "" Then
                                 Exit For
                             End If
-                            For c = 0 To ps_Last_input_time(i) - 1 Step 1
+                            For c = 0 To ps_day_row_count(i) - 1 Step 1
                                 .Cells(k, 0).Text = Format(CDate(ps_date(i)), "ddd")
                                 .Cells(k, 1).Text = ps_date(i)
 
@@ -1607,18 +1603,16 @@ Partial Public Class Form_meals
                                 For j = 0 To 10 Step 1
                                     If ps_pat_pat_Value(i, j, c) = 601 Then
                                         .Cells(k, j + 2).Text = "HI"
-                                        Dim textCellType901 As New FarPoint.Win.Spread.CellType.TextCellType
-                                        .Cells(k, j + 2).CellType = textCellType901
+                                        .Cells(k, j + 2).CellType = New FarPoint.Win.Spread.CellType.TextCellType
                                     ElseIf ps_pat_pat_Value(i, j, c) = 19 Then
                                         .Cells(k, j + 2).Text = "LO"
-                                        Dim textCellType902 As New FarPoint.Win.Spread.CellType.TextCellType
-                                        .Cells(k, j + 2).CellType = textCellType902
+                                        .Cells(k, j + 2).CellType = New FarPoint.Win.Spread.CellType.TextCellType
                                     Else
                                         .Cells(k, j + 2).Text = ps_pat_pat_Value(i, j, c)
                                     End If
                                     If ps_pat_pat_Value(i, j, c) <> "" Then
-                                        .Cells(k, j + 2).Note = Form_main.GetStr("time") & " : " & Format(CDate(ps_pat_pat_event(i, j, c)), "HH:mm") & vbNewLine & _
-                                            Form_main.GetStr("_event") & " : " & ps_pat_pat_input(i, j, c) & vbNewLine & _
+                                        .Cells(k, j + 2).Note = Form_main.GetStr("time") & " : " & Format(CDate(ps_pat_pat_time(i, j, c)), "HH:mm") & vbNewLine & _
+                                            Form_main.GetStr("_event") & " : " & ps_pat_pat_event(i, j, c) & vbNewLine & _
                                             Form_main.GetStr("input") & " : " & ps_pat_pat_input_id(i, j, c)
                                     End If
                                     .Cells(k, j + 2).NoteIndicatorSize = New Size(9, 9)

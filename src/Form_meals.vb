@@ -142,8 +142,8 @@ Partial Public Class Form_meals
 				End If
 				
 				If Set_Table_Value() = True Then
-					' Stays False if Set_Table_Value fails or any step throws, since the outer
-					' Catch swallows it.
+					' Set_Table_Value returns True when building the table failed; show_Table1
+					' then returns True too, and Timer1_Tick builds the table again.
 					show_Table1 = True
 				End If
 				
