@@ -20,8 +20,7 @@ Public Class Form_Find_Member
 
     Private Sub Btn_OK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_OK.Click
         If ListBox1.SelectedIndex < 0 Then Exit Sub
-        Dim m As String() = pvl_Members(ListBox1.SelectedIndex)
-        Set_Member(m)
+        Set_Member(pvl_Members(ListBox1.SelectedIndex))
         show_Glucose_Data(pbs_StartPath & "\Data\" & userDataSet(3) & ".dba")
         DialogResult = DialogResult.OK
     End Sub

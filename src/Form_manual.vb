@@ -157,11 +157,11 @@ Partial Public Class Form_manual
                     End Select
                 End If
 
-                Dim dq As String = Format(CDate(spread.Cells(j, 0).Text), "yyyy")
+                Dim str_year As String = Format(CDate(spread.Cells(j, 0).Text), "yyyy")
                 ' The date from column 0 is re-parsed, given a fixed 12:14 time, and written back
                 ' in the current culture's short date form. Later code reads it back with CDate.
-                Dim dq_out As New DateTime(CInt(dq), CDate(spread.Cells(j, 0).Text).Month, CDate(spread.Cells(j, 0).Text).Day, 12, 14, 0)
-                spread.Cells(j, 0).Text = dq_out.ToShortDateString
+                Dim row_date As New DateTime(CInt(str_year), CDate(spread.Cells(j, 0).Text).Month, CDate(spread.Cells(j, 0).Text).Day, 12, 14, 0)
+                spread.Cells(j, 0).Text = row_date.ToShortDateString
             Catch ex As Exception
 
             End Try
@@ -190,9 +190,9 @@ Partial Public Class Form_manual
             ' Btn_Edit writes to this row, so it must hold the last clicked row, not the current
             ' selection.
             pvi_spread_row = e.Row
-            Dim a As String = Form_main.GetStr("_auto")
+            Dim str_auto As String = Form_main.GetStr("_auto")
             'автоматически полученные измерения запрещаем удалять и менять
-            If spread.Cells(e.Row, 4).Text = a Then
+            If spread.Cells(e.Row, 4).Text = str_auto Then
                 Btn_Edit.Enabled = False
                 Btn_Delete.Enabled = False
             Else

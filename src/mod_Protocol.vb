@@ -108,7 +108,6 @@ Public Module mod_Protocol
         myPrintInfo.Margin = pm
         With myPrintInfo
             .Centering = FarPoint.Win.Spread.Centering.Horizontal
-            Dim FILE As String = ""
             ' The order matters: the header's graphic code refers to image index 0, the
             ' report's graph.
             .Images = images
