@@ -21,7 +21,7 @@ Public Class Form_Find_Member
     Private Sub Btn_OK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_OK.Click
         If ListBox1.SelectedIndex < 0 Then Exit Sub
         Set_Member(pvl_Members(ListBox1.SelectedIndex))
-        show_Glucose_Data(pbs_StartPath & "\Data\" & userDataSet(3) & ".dba")
+        show_Glucose_Data(Readings_File())
         DialogResult = DialogResult.OK
     End Sub
 

@@ -23,7 +23,7 @@ Partial Public Class Form_manual
         ' The file holds one reading per LF-terminated line, with comma-separated fields in the
         ' grid's column order: date, value, event code, time and entry marker. There is no header
         ' row.
-        spread.LoadTextFile(pbs_StartPath & "\Data\" & userDataSet(3) & ".dba", TextFileFlags.ForceCellDelimiter, Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.UTF8)
+        spread.LoadTextFile(Readings_File(), TextFileFlags.ForceCellDelimiter, Model.IncludeHeaders.None, vbLf, ",", "", System.Text.Encoding.UTF8)
 
         Try
             ' An empty first cell means the file had no readings. The form stays open with an
@@ -315,7 +315,7 @@ Partial Public Class Form_manual
                       Event_Code(spread.Cells(j, 2).Text) & "," & spread.Cells(j, 3).Text & "," &
                       If(spread.Cells(j, 4).Text = Form_main.GetStr("_auto"), "A", "M"))
         Next
-        IO.File.WriteAllText(pbs_StartPath & "\Data\" & userDataSet(3) & ".dba", String.Join(vbLf, lines) & If(lines.Count > 0, vbLf, ""))
+        IO.File.WriteAllText(Readings_File(), String.Join(vbLf, lines) & If(lines.Count > 0, vbLf, ""))
         DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 End Class

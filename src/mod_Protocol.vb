@@ -58,6 +58,11 @@ Public Module mod_Protocol
         Return pbs_StartPath & "\Data\members.dat"
     End Function
 
+    ' The chosen member's readings file.
+    Public Function Readings_File() As String
+        Return pbs_StartPath & "\Data\" & userDataSet(3) & ".dba"
+    End Function
+
     Public Function Read_Members() As List(Of String())
         Dim members As New List(Of String())
         If IO.File.Exists(Member_File()) Then
@@ -128,11 +133,9 @@ Public Module mod_Protocol
     ''' readings and rebuilds the period of the window's period list.
     ''' </summary>
     Public Sub Manual_Entry(ByVal Cmb_Date_Inter As ComboBox)
-        Dim pvs_db_path_res As String = pbs_StartPath & "\Data\" & userDataSet(3) & ".dba"
-
         If Form_manual.ShowDialog() = DialogResult.OK Then
             '혈당.
-            show_Glucose_Data(pvs_db_path_res)
+            show_Glucose_Data(Readings_File())
             ' 초기화 하기. 
             If Cmb_Date_Inter.SelectedIndex = userDataSet(5) Then
                 ' Setting SelectedIndex to the value it already has raises no
