@@ -38,8 +38,8 @@ Public Class LogbookTests
         NewMember()
         Using f = Open(Of Form_report_Logbooks)()
             Dim stat = f.FpSpread2.ActiveSheet
-            Assert.Equal("138 250 65 6 8", String.Join(" ", Enumerable.Range(0, 5).Select(Function(r) stat.Cells(r, 1).Text)))
-            Assert.Equal("26 75 6 2 1", String.Join(" ", Enumerable.Range(0, 5).Select(Function(r) stat.Cells(r, 3).Text)))
+            Assert.Equal("138 250 65 6 8", Texts(stat, 1))
+            Assert.Equal("26 75 6 2 1", Texts(stat, 3))
             Assert.Equal("80~120", stat.Cells(1, 5).Text)
             Assert.Equal(Main.GetStr("average"), stat.Cells(0, 0).Text)
         End Using

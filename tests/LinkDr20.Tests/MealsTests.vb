@@ -122,7 +122,7 @@ Public Class MealsTests
         NewMember()
         Using f = Open(Of Form_meals)()
             Dim stat = f.FpSpread2.ActiveSheet
-            Assert.Equal("138 250 65 6 8", String.Join(" ", Enumerable.Range(0, 5).Select(Function(r) stat.Cells(r, 1).Text)))
+            Assert.Equal("138 250 65 6 8", Texts(stat, 1))
             f.Cmb_Date_Inter.SelectedIndex = 0
             CallPrivate(f, "Timer1_Tick", f.Timer1, EventArgs.Empty)
             Assert.Equal(7 + 5, f.FpSpread1.ActiveSheet.RowCount)
